@@ -19,6 +19,7 @@ Partial Public Class Form1
         strContents = objReader.ReadLine()
         Do While strContents IsNot Nothing
             i = i + 1
+            ReDim Preserve settings(i)
             settings(i) = strContents
             strContents = objReader.ReadLine()
         Loop
@@ -474,7 +475,7 @@ Partial Public Class Form1
     ''' Toggles the form between the full settings panel and a collapsed strip. sopen is True while
     ''' the form is expanded.
     ''' </summary>
-    Private Sub Button1_Click()
+    Private Sub Button1_Click() Handles Button1.Click
         If sopen = False Then
             sopen = True
             Me.Height = 730
@@ -482,5 +483,13 @@ Partial Public Class Form1
             sopen = False
             Me.Height = 85
         End If
+    End Sub
+
+    ''' <summary>
+    ''' The delay is Timer5's interval, which update_high_revs reads back for the key hold.
+    ''' </summary>
+    Private Sub TrackBar1_Scroll(ByVal sender As Object, ByVal e As EventArgs) Handles TrackBar1.Scroll
+        Label9.Text = TrackBar1.Value & " Milliseconds"
+        Timer5.Interval = TrackBar1.Value
     End Sub
 End Class
