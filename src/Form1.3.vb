@@ -197,7 +197,7 @@ Partial Public Class Form1
             ElseIf veh = "RAC" Then
                 ' For RAC, the tick box is recrev, while the text boxes are racl and rach.
                 If recrev.Checked = True Then
-                    If newvalue >= rach.Text And newvalue < rach.Text Then
+                    If newvalue >= rach.Text Then
                         keybd_event(key, 0, 0 + 1, 0)
                         Thread.Sleep(bouncetimer)
                         keybd_event(key, 0, 0 + 2, 0)
@@ -230,7 +230,7 @@ Partial Public Class Form1
                 End If
             ElseIf veh = "UFR" Then
                 If ufrrev.Checked = True Then
-                    If newvalue >= ufrh.Text And newvalue < ufrh.Text Then
+                    If newvalue >= ufrh.Text Then
                         keybd_event(key, 0, 0 + 1, 0)
                         Thread.Sleep(bouncetimer)
                         keybd_event(key, 0, 0 + 2, 0)
@@ -263,7 +263,7 @@ Partial Public Class Form1
                 End If
             ElseIf veh = "FXR" Then
                 If fxrrev.Checked = True Then
-                    If newvalue >= fxrh.Text And newvalue < fxrh.Text Then
+                    If newvalue >= fxrh.Text Then
                         keybd_event(key, 0, 0 + 1, 0)
                         Thread.Sleep(bouncetimer)
                         keybd_event(key, 0, 0 + 2, 0)
