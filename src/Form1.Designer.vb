@@ -214,7 +214,7 @@ Partial Class Form1
         Me.GroupBox1.Controls.Add(Me.uf1eng)
         Me.GroupBox1.Location = New System.Drawing.Point(12, 48)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(130, 92)
+        Me.GroupBox1.Size = New System.Drawing.Size(130, 100)
         Me.GroupBox1.TabIndex = 4
         Me.GroupBox1.TabStop = False
         Me.GroupBox1.Text = "UF1"
@@ -222,7 +222,7 @@ Partial Class Form1
         'uf1eng
         '
         Me.uf1eng.AutoSize = True
-        Me.uf1eng.Location = New System.Drawing.Point(8, 19)
+        Me.uf1eng.Location = New System.Drawing.Point(8, 22)
         Me.uf1eng.Name = "uf1eng"
         Me.uf1eng.Size = New System.Drawing.Size(59, 17)
         Me.uf1eng.TabIndex = 5
@@ -232,7 +232,7 @@ Partial Class Form1
         'uf1rev
         '
         Me.uf1rev.AutoSize = True
-        Me.uf1rev.Location = New System.Drawing.Point(8, 42)
+        Me.uf1rev.Location = New System.Drawing.Point(8, 46)
         Me.uf1rev.Name = "uf1rev"
         Me.uf1rev.Size = New System.Drawing.Size(79, 17)
         Me.uf1rev.TabIndex = 6
@@ -241,14 +241,14 @@ Partial Class Form1
         '
         'uf1l
         '
-        Me.uf1l.Location = New System.Drawing.Point(8, 64)
+        Me.uf1l.Location = New System.Drawing.Point(8, 70)
         Me.uf1l.Name = "uf1l"
         Me.uf1l.Size = New System.Drawing.Size(55, 20)
         Me.uf1l.TabIndex = 7
         '
         'uf1h
         '
-        Me.uf1h.Location = New System.Drawing.Point(67, 64)
+        Me.uf1h.Location = New System.Drawing.Point(67, 70)
         Me.uf1h.Name = "uf1h"
         Me.uf1h.Size = New System.Drawing.Size(55, 20)
         Me.uf1h.TabIndex = 8
@@ -261,7 +261,7 @@ Partial Class Form1
         Me.GroupBox10.Controls.Add(Me.xfgeng)
         Me.GroupBox10.Location = New System.Drawing.Point(150, 48)
         Me.GroupBox10.Name = "GroupBox10"
-        Me.GroupBox10.Size = New System.Drawing.Size(130, 92)
+        Me.GroupBox10.Size = New System.Drawing.Size(130, 100)
         Me.GroupBox10.TabIndex = 9
         Me.GroupBox10.TabStop = False
         Me.GroupBox10.Text = "XFG"
@@ -269,7 +269,7 @@ Partial Class Form1
         'xfgeng
         '
         Me.xfgeng.AutoSize = True
-        Me.xfgeng.Location = New System.Drawing.Point(8, 19)
+        Me.xfgeng.Location = New System.Drawing.Point(8, 22)
         Me.xfgeng.Name = "xfgeng"
         Me.xfgeng.Size = New System.Drawing.Size(59, 17)
         Me.xfgeng.TabIndex = 10
@@ -279,7 +279,7 @@ Partial Class Form1
         'xfgrev
         '
         Me.xfgrev.AutoSize = True
-        Me.xfgrev.Location = New System.Drawing.Point(8, 42)
+        Me.xfgrev.Location = New System.Drawing.Point(8, 46)
         Me.xfgrev.Name = "xfgrev"
         Me.xfgrev.Size = New System.Drawing.Size(79, 17)
         Me.xfgrev.TabIndex = 11
@@ -288,14 +288,14 @@ Partial Class Form1
         '
         'xfgl
         '
-        Me.xfgl.Location = New System.Drawing.Point(8, 64)
+        Me.xfgl.Location = New System.Drawing.Point(8, 70)
         Me.xfgl.Name = "xfgl"
         Me.xfgl.Size = New System.Drawing.Size(55, 20)
         Me.xfgl.TabIndex = 12
         '
         'xfgh
         '
-        Me.xfgh.Location = New System.Drawing.Point(67, 64)
+        Me.xfgh.Location = New System.Drawing.Point(67, 70)
         Me.xfgh.Name = "xfgh"
         Me.xfgh.Size = New System.Drawing.Size(55, 20)
         Me.xfgh.TabIndex = 13
@@ -308,7 +308,7 @@ Partial Class Form1
         Me.GroupBox2.Controls.Add(Me.xrgeng)
         Me.GroupBox2.Location = New System.Drawing.Point(288, 48)
         Me.GroupBox2.Name = "GroupBox2"
-        Me.GroupBox2.Size = New System.Drawing.Size(130, 92)
+        Me.GroupBox2.Size = New System.Drawing.Size(130, 100)
         Me.GroupBox2.TabIndex = 14
         Me.GroupBox2.TabStop = False
         Me.GroupBox2.Text = "XRG"
@@ -316,7 +316,7 @@ Partial Class Form1
         'xrgeng
         '
         Me.xrgeng.AutoSize = True
-        Me.xrgeng.Location = New System.Drawing.Point(8, 19)
+        Me.xrgeng.Location = New System.Drawing.Point(8, 22)
         Me.xrgeng.Name = "xrgeng"
         Me.xrgeng.Size = New System.Drawing.Size(59, 17)
         Me.xrgeng.TabIndex = 15
@@ -326,7 +326,7 @@ Partial Class Form1
         'xrgrev
         '
         Me.xrgrev.AutoSize = True
-        Me.xrgrev.Location = New System.Drawing.Point(8, 42)
+        Me.xrgrev.Location = New System.Drawing.Point(8, 46)
         Me.xrgrev.Name = "xrgrev"
         Me.xrgrev.Size = New System.Drawing.Size(79, 17)
         Me.xrgrev.TabIndex = 16
@@ -335,14 +335,14 @@ Partial Class Form1
         '
         'xrgl
         '
-        Me.xrgl.Location = New System.Drawing.Point(8, 64)
+        Me.xrgl.Location = New System.Drawing.Point(8, 70)
         Me.xrgl.Name = "xrgl"
         Me.xrgl.Size = New System.Drawing.Size(55, 20)
         Me.xrgl.TabIndex = 17
         '
         'xrgh
         '
-        Me.xrgh.Location = New System.Drawing.Point(67, 64)
+        Me.xrgh.Location = New System.Drawing.Point(67, 70)
         Me.xrgh.Name = "xrgh"
         Me.xrgh.Size = New System.Drawing.Size(55, 20)
         Me.xrgh.TabIndex = 18
@@ -355,7 +355,7 @@ Partial Class Form1
         Me.GroupBox9.Controls.Add(Me.lx4eng)
         Me.GroupBox9.Location = New System.Drawing.Point(426, 48)
         Me.GroupBox9.Name = "GroupBox9"
-        Me.GroupBox9.Size = New System.Drawing.Size(130, 92)
+        Me.GroupBox9.Size = New System.Drawing.Size(130, 100)
         Me.GroupBox9.TabIndex = 19
         Me.GroupBox9.TabStop = False
         Me.GroupBox9.Text = "LX4"
@@ -363,7 +363,7 @@ Partial Class Form1
         'lx4eng
         '
         Me.lx4eng.AutoSize = True
-        Me.lx4eng.Location = New System.Drawing.Point(8, 19)
+        Me.lx4eng.Location = New System.Drawing.Point(8, 22)
         Me.lx4eng.Name = "lx4eng"
         Me.lx4eng.Size = New System.Drawing.Size(59, 17)
         Me.lx4eng.TabIndex = 20
@@ -373,7 +373,7 @@ Partial Class Form1
         'lx4rev
         '
         Me.lx4rev.AutoSize = True
-        Me.lx4rev.Location = New System.Drawing.Point(8, 42)
+        Me.lx4rev.Location = New System.Drawing.Point(8, 46)
         Me.lx4rev.Name = "lx4rev"
         Me.lx4rev.Size = New System.Drawing.Size(79, 17)
         Me.lx4rev.TabIndex = 21
@@ -382,14 +382,14 @@ Partial Class Form1
         '
         'lx4l
         '
-        Me.lx4l.Location = New System.Drawing.Point(8, 64)
+        Me.lx4l.Location = New System.Drawing.Point(8, 70)
         Me.lx4l.Name = "lx4l"
         Me.lx4l.Size = New System.Drawing.Size(55, 20)
         Me.lx4l.TabIndex = 22
         '
         'lx4h
         '
-        Me.lx4h.Location = New System.Drawing.Point(67, 64)
+        Me.lx4h.Location = New System.Drawing.Point(67, 70)
         Me.lx4h.Name = "lx4h"
         Me.lx4h.Size = New System.Drawing.Size(55, 20)
         Me.lx4h.TabIndex = 23
@@ -402,7 +402,7 @@ Partial Class Form1
         Me.GroupBox3.Controls.Add(Me.lx6eng)
         Me.GroupBox3.Location = New System.Drawing.Point(564, 48)
         Me.GroupBox3.Name = "GroupBox3"
-        Me.GroupBox3.Size = New System.Drawing.Size(130, 92)
+        Me.GroupBox3.Size = New System.Drawing.Size(130, 100)
         Me.GroupBox3.TabIndex = 24
         Me.GroupBox3.TabStop = False
         Me.GroupBox3.Text = "LX6"
@@ -410,7 +410,7 @@ Partial Class Form1
         'lx6eng
         '
         Me.lx6eng.AutoSize = True
-        Me.lx6eng.Location = New System.Drawing.Point(8, 19)
+        Me.lx6eng.Location = New System.Drawing.Point(8, 22)
         Me.lx6eng.Name = "lx6eng"
         Me.lx6eng.Size = New System.Drawing.Size(59, 17)
         Me.lx6eng.TabIndex = 25
@@ -420,7 +420,7 @@ Partial Class Form1
         'lx6rev
         '
         Me.lx6rev.AutoSize = True
-        Me.lx6rev.Location = New System.Drawing.Point(8, 42)
+        Me.lx6rev.Location = New System.Drawing.Point(8, 46)
         Me.lx6rev.Name = "lx6rev"
         Me.lx6rev.Size = New System.Drawing.Size(79, 17)
         Me.lx6rev.TabIndex = 26
@@ -429,14 +429,14 @@ Partial Class Form1
         '
         'lx6l
         '
-        Me.lx6l.Location = New System.Drawing.Point(8, 64)
+        Me.lx6l.Location = New System.Drawing.Point(8, 70)
         Me.lx6l.Name = "lx6l"
         Me.lx6l.Size = New System.Drawing.Size(55, 20)
         Me.lx6l.TabIndex = 27
         '
         'lx6h
         '
-        Me.lx6h.Location = New System.Drawing.Point(67, 64)
+        Me.lx6h.Location = New System.Drawing.Point(67, 70)
         Me.lx6h.Name = "lx6h"
         Me.lx6h.Size = New System.Drawing.Size(55, 20)
         Me.lx6h.TabIndex = 28
@@ -447,9 +447,9 @@ Partial Class Form1
         Me.GroupBox8.Controls.Add(Me.rb4l)
         Me.GroupBox8.Controls.Add(Me.rb4rev)
         Me.GroupBox8.Controls.Add(Me.rb4eng)
-        Me.GroupBox8.Location = New System.Drawing.Point(12, 148)
+        Me.GroupBox8.Location = New System.Drawing.Point(12, 156)
         Me.GroupBox8.Name = "GroupBox8"
-        Me.GroupBox8.Size = New System.Drawing.Size(130, 92)
+        Me.GroupBox8.Size = New System.Drawing.Size(130, 100)
         Me.GroupBox8.TabIndex = 29
         Me.GroupBox8.TabStop = False
         Me.GroupBox8.Text = "RB4"
@@ -457,7 +457,7 @@ Partial Class Form1
         'rb4eng
         '
         Me.rb4eng.AutoSize = True
-        Me.rb4eng.Location = New System.Drawing.Point(8, 19)
+        Me.rb4eng.Location = New System.Drawing.Point(8, 22)
         Me.rb4eng.Name = "rb4eng"
         Me.rb4eng.Size = New System.Drawing.Size(59, 17)
         Me.rb4eng.TabIndex = 30
@@ -467,7 +467,7 @@ Partial Class Form1
         'rb4rev
         '
         Me.rb4rev.AutoSize = True
-        Me.rb4rev.Location = New System.Drawing.Point(8, 42)
+        Me.rb4rev.Location = New System.Drawing.Point(8, 46)
         Me.rb4rev.Name = "rb4rev"
         Me.rb4rev.Size = New System.Drawing.Size(79, 17)
         Me.rb4rev.TabIndex = 31
@@ -476,14 +476,14 @@ Partial Class Form1
         '
         'rb4l
         '
-        Me.rb4l.Location = New System.Drawing.Point(8, 64)
+        Me.rb4l.Location = New System.Drawing.Point(8, 70)
         Me.rb4l.Name = "rb4l"
         Me.rb4l.Size = New System.Drawing.Size(55, 20)
         Me.rb4l.TabIndex = 32
         '
         'rb4h
         '
-        Me.rb4h.Location = New System.Drawing.Point(67, 64)
+        Me.rb4h.Location = New System.Drawing.Point(67, 70)
         Me.rb4h.Name = "rb4h"
         Me.rb4h.Size = New System.Drawing.Size(55, 20)
         Me.rb4h.TabIndex = 33
@@ -494,9 +494,9 @@ Partial Class Form1
         Me.GroupBox6.Controls.Add(Me.fxol)
         Me.GroupBox6.Controls.Add(Me.fxorev)
         Me.GroupBox6.Controls.Add(Me.fxoeng)
-        Me.GroupBox6.Location = New System.Drawing.Point(150, 148)
+        Me.GroupBox6.Location = New System.Drawing.Point(150, 156)
         Me.GroupBox6.Name = "GroupBox6"
-        Me.GroupBox6.Size = New System.Drawing.Size(130, 92)
+        Me.GroupBox6.Size = New System.Drawing.Size(130, 100)
         Me.GroupBox6.TabIndex = 34
         Me.GroupBox6.TabStop = False
         Me.GroupBox6.Text = "FXO"
@@ -504,7 +504,7 @@ Partial Class Form1
         'fxoeng
         '
         Me.fxoeng.AutoSize = True
-        Me.fxoeng.Location = New System.Drawing.Point(8, 19)
+        Me.fxoeng.Location = New System.Drawing.Point(8, 22)
         Me.fxoeng.Name = "fxoeng"
         Me.fxoeng.Size = New System.Drawing.Size(59, 17)
         Me.fxoeng.TabIndex = 35
@@ -514,7 +514,7 @@ Partial Class Form1
         'fxorev
         '
         Me.fxorev.AutoSize = True
-        Me.fxorev.Location = New System.Drawing.Point(8, 42)
+        Me.fxorev.Location = New System.Drawing.Point(8, 46)
         Me.fxorev.Name = "fxorev"
         Me.fxorev.Size = New System.Drawing.Size(79, 17)
         Me.fxorev.TabIndex = 36
@@ -523,14 +523,14 @@ Partial Class Form1
         '
         'fxol
         '
-        Me.fxol.Location = New System.Drawing.Point(8, 64)
+        Me.fxol.Location = New System.Drawing.Point(8, 70)
         Me.fxol.Name = "fxol"
         Me.fxol.Size = New System.Drawing.Size(55, 20)
         Me.fxol.TabIndex = 37
         '
         'fxoh
         '
-        Me.fxoh.Location = New System.Drawing.Point(67, 64)
+        Me.fxoh.Location = New System.Drawing.Point(67, 70)
         Me.fxoh.Name = "fxoh"
         Me.fxoh.Size = New System.Drawing.Size(55, 20)
         Me.fxoh.TabIndex = 38
@@ -541,9 +541,9 @@ Partial Class Form1
         Me.GroupBox7.Controls.Add(Me.xrtl)
         Me.GroupBox7.Controls.Add(Me.xrtrev)
         Me.GroupBox7.Controls.Add(Me.xrteng)
-        Me.GroupBox7.Location = New System.Drawing.Point(288, 148)
+        Me.GroupBox7.Location = New System.Drawing.Point(288, 156)
         Me.GroupBox7.Name = "GroupBox7"
-        Me.GroupBox7.Size = New System.Drawing.Size(130, 92)
+        Me.GroupBox7.Size = New System.Drawing.Size(130, 100)
         Me.GroupBox7.TabIndex = 39
         Me.GroupBox7.TabStop = False
         Me.GroupBox7.Text = "XRT"
@@ -551,7 +551,7 @@ Partial Class Form1
         'xrteng
         '
         Me.xrteng.AutoSize = True
-        Me.xrteng.Location = New System.Drawing.Point(8, 19)
+        Me.xrteng.Location = New System.Drawing.Point(8, 22)
         Me.xrteng.Name = "xrteng"
         Me.xrteng.Size = New System.Drawing.Size(59, 17)
         Me.xrteng.TabIndex = 40
@@ -561,7 +561,7 @@ Partial Class Form1
         'xrtrev
         '
         Me.xrtrev.AutoSize = True
-        Me.xrtrev.Location = New System.Drawing.Point(8, 42)
+        Me.xrtrev.Location = New System.Drawing.Point(8, 46)
         Me.xrtrev.Name = "xrtrev"
         Me.xrtrev.Size = New System.Drawing.Size(79, 17)
         Me.xrtrev.TabIndex = 41
@@ -570,14 +570,14 @@ Partial Class Form1
         '
         'xrtl
         '
-        Me.xrtl.Location = New System.Drawing.Point(8, 64)
+        Me.xrtl.Location = New System.Drawing.Point(8, 70)
         Me.xrtl.Name = "xrtl"
         Me.xrtl.Size = New System.Drawing.Size(55, 20)
         Me.xrtl.TabIndex = 42
         '
         'xrth
         '
-        Me.xrth.Location = New System.Drawing.Point(67, 64)
+        Me.xrth.Location = New System.Drawing.Point(67, 70)
         Me.xrth.Name = "xrth"
         Me.xrth.Size = New System.Drawing.Size(55, 20)
         Me.xrth.TabIndex = 43
@@ -588,9 +588,9 @@ Partial Class Form1
         Me.GroupBox5.Controls.Add(Me.racl)
         Me.GroupBox5.Controls.Add(Me.recrev)
         Me.GroupBox5.Controls.Add(Me.raceng)
-        Me.GroupBox5.Location = New System.Drawing.Point(426, 148)
+        Me.GroupBox5.Location = New System.Drawing.Point(426, 156)
         Me.GroupBox5.Name = "GroupBox5"
-        Me.GroupBox5.Size = New System.Drawing.Size(130, 92)
+        Me.GroupBox5.Size = New System.Drawing.Size(130, 100)
         Me.GroupBox5.TabIndex = 44
         Me.GroupBox5.TabStop = False
         Me.GroupBox5.Text = "RAC"
@@ -598,7 +598,7 @@ Partial Class Form1
         'raceng
         '
         Me.raceng.AutoSize = True
-        Me.raceng.Location = New System.Drawing.Point(8, 19)
+        Me.raceng.Location = New System.Drawing.Point(8, 22)
         Me.raceng.Name = "raceng"
         Me.raceng.Size = New System.Drawing.Size(59, 17)
         Me.raceng.TabIndex = 45
@@ -608,7 +608,7 @@ Partial Class Form1
         'recrev
         '
         Me.recrev.AutoSize = True
-        Me.recrev.Location = New System.Drawing.Point(8, 42)
+        Me.recrev.Location = New System.Drawing.Point(8, 46)
         Me.recrev.Name = "recrev"
         Me.recrev.Size = New System.Drawing.Size(79, 17)
         Me.recrev.TabIndex = 46
@@ -617,14 +617,14 @@ Partial Class Form1
         '
         'racl
         '
-        Me.racl.Location = New System.Drawing.Point(8, 64)
+        Me.racl.Location = New System.Drawing.Point(8, 70)
         Me.racl.Name = "racl"
         Me.racl.Size = New System.Drawing.Size(55, 20)
         Me.racl.TabIndex = 47
         '
         'rach
         '
-        Me.rach.Location = New System.Drawing.Point(67, 64)
+        Me.rach.Location = New System.Drawing.Point(67, 70)
         Me.rach.Name = "rach"
         Me.rach.Size = New System.Drawing.Size(55, 20)
         Me.rach.TabIndex = 48
@@ -635,9 +635,9 @@ Partial Class Form1
         Me.GroupBox4.Controls.Add(Me.fz5l)
         Me.GroupBox4.Controls.Add(Me.fz5rev)
         Me.GroupBox4.Controls.Add(Me.fz5eng)
-        Me.GroupBox4.Location = New System.Drawing.Point(564, 148)
+        Me.GroupBox4.Location = New System.Drawing.Point(564, 156)
         Me.GroupBox4.Name = "GroupBox4"
-        Me.GroupBox4.Size = New System.Drawing.Size(130, 92)
+        Me.GroupBox4.Size = New System.Drawing.Size(130, 100)
         Me.GroupBox4.TabIndex = 49
         Me.GroupBox4.TabStop = False
         Me.GroupBox4.Text = "FZ5"
@@ -645,7 +645,7 @@ Partial Class Form1
         'fz5eng
         '
         Me.fz5eng.AutoSize = True
-        Me.fz5eng.Location = New System.Drawing.Point(8, 19)
+        Me.fz5eng.Location = New System.Drawing.Point(8, 22)
         Me.fz5eng.Name = "fz5eng"
         Me.fz5eng.Size = New System.Drawing.Size(59, 17)
         Me.fz5eng.TabIndex = 50
@@ -655,7 +655,7 @@ Partial Class Form1
         'fz5rev
         '
         Me.fz5rev.AutoSize = True
-        Me.fz5rev.Location = New System.Drawing.Point(8, 42)
+        Me.fz5rev.Location = New System.Drawing.Point(8, 46)
         Me.fz5rev.Name = "fz5rev"
         Me.fz5rev.Size = New System.Drawing.Size(79, 17)
         Me.fz5rev.TabIndex = 51
@@ -664,14 +664,14 @@ Partial Class Form1
         '
         'fz5l
         '
-        Me.fz5l.Location = New System.Drawing.Point(8, 64)
+        Me.fz5l.Location = New System.Drawing.Point(8, 70)
         Me.fz5l.Name = "fz5l"
         Me.fz5l.Size = New System.Drawing.Size(55, 20)
         Me.fz5l.TabIndex = 52
         '
         'fz5h
         '
-        Me.fz5h.Location = New System.Drawing.Point(67, 64)
+        Me.fz5h.Location = New System.Drawing.Point(67, 70)
         Me.fz5h.Name = "fz5h"
         Me.fz5h.Size = New System.Drawing.Size(55, 20)
         Me.fz5h.TabIndex = 53
@@ -682,9 +682,9 @@ Partial Class Form1
         Me.GroupBox15.Controls.Add(Me.ufrl)
         Me.GroupBox15.Controls.Add(Me.ufrrev)
         Me.GroupBox15.Controls.Add(Me.ufreng)
-        Me.GroupBox15.Location = New System.Drawing.Point(12, 248)
+        Me.GroupBox15.Location = New System.Drawing.Point(12, 264)
         Me.GroupBox15.Name = "GroupBox15"
-        Me.GroupBox15.Size = New System.Drawing.Size(130, 92)
+        Me.GroupBox15.Size = New System.Drawing.Size(130, 100)
         Me.GroupBox15.TabIndex = 54
         Me.GroupBox15.TabStop = False
         Me.GroupBox15.Text = "UFR"
@@ -692,7 +692,7 @@ Partial Class Form1
         'ufreng
         '
         Me.ufreng.AutoSize = True
-        Me.ufreng.Location = New System.Drawing.Point(8, 19)
+        Me.ufreng.Location = New System.Drawing.Point(8, 22)
         Me.ufreng.Name = "ufreng"
         Me.ufreng.Size = New System.Drawing.Size(59, 17)
         Me.ufreng.TabIndex = 55
@@ -702,7 +702,7 @@ Partial Class Form1
         'ufrrev
         '
         Me.ufrrev.AutoSize = True
-        Me.ufrrev.Location = New System.Drawing.Point(8, 42)
+        Me.ufrrev.Location = New System.Drawing.Point(8, 46)
         Me.ufrrev.Name = "ufrrev"
         Me.ufrrev.Size = New System.Drawing.Size(79, 17)
         Me.ufrrev.TabIndex = 56
@@ -711,14 +711,14 @@ Partial Class Form1
         '
         'ufrl
         '
-        Me.ufrl.Location = New System.Drawing.Point(8, 64)
+        Me.ufrl.Location = New System.Drawing.Point(8, 70)
         Me.ufrl.Name = "ufrl"
         Me.ufrl.Size = New System.Drawing.Size(55, 20)
         Me.ufrl.TabIndex = 57
         '
         'ufrh
         '
-        Me.ufrh.Location = New System.Drawing.Point(67, 64)
+        Me.ufrh.Location = New System.Drawing.Point(67, 70)
         Me.ufrh.Name = "ufrh"
         Me.ufrh.Size = New System.Drawing.Size(55, 20)
         Me.ufrh.TabIndex = 58
@@ -729,9 +729,9 @@ Partial Class Form1
         Me.GroupBox20.Controls.Add(Me.xfrl)
         Me.GroupBox20.Controls.Add(Me.xfrrev)
         Me.GroupBox20.Controls.Add(Me.xfreng)
-        Me.GroupBox20.Location = New System.Drawing.Point(150, 248)
+        Me.GroupBox20.Location = New System.Drawing.Point(150, 264)
         Me.GroupBox20.Name = "GroupBox20"
-        Me.GroupBox20.Size = New System.Drawing.Size(130, 92)
+        Me.GroupBox20.Size = New System.Drawing.Size(130, 100)
         Me.GroupBox20.TabIndex = 59
         Me.GroupBox20.TabStop = False
         Me.GroupBox20.Text = "XFR"
@@ -739,7 +739,7 @@ Partial Class Form1
         'xfreng
         '
         Me.xfreng.AutoSize = True
-        Me.xfreng.Location = New System.Drawing.Point(8, 19)
+        Me.xfreng.Location = New System.Drawing.Point(8, 22)
         Me.xfreng.Name = "xfreng"
         Me.xfreng.Size = New System.Drawing.Size(59, 17)
         Me.xfreng.TabIndex = 60
@@ -749,7 +749,7 @@ Partial Class Form1
         'xfrrev
         '
         Me.xfrrev.AutoSize = True
-        Me.xfrrev.Location = New System.Drawing.Point(8, 42)
+        Me.xfrrev.Location = New System.Drawing.Point(8, 46)
         Me.xfrrev.Name = "xfrrev"
         Me.xfrrev.Size = New System.Drawing.Size(79, 17)
         Me.xfrrev.TabIndex = 61
@@ -758,14 +758,14 @@ Partial Class Form1
         '
         'xfrl
         '
-        Me.xfrl.Location = New System.Drawing.Point(8, 64)
+        Me.xfrl.Location = New System.Drawing.Point(8, 70)
         Me.xfrl.Name = "xfrl"
         Me.xfrl.Size = New System.Drawing.Size(55, 20)
         Me.xfrl.TabIndex = 62
         '
         'xfrh
         '
-        Me.xfrh.Location = New System.Drawing.Point(67, 64)
+        Me.xfrh.Location = New System.Drawing.Point(67, 70)
         Me.xfrh.Name = "xfrh"
         Me.xfrh.Size = New System.Drawing.Size(55, 20)
         Me.xfrh.TabIndex = 63
@@ -776,9 +776,9 @@ Partial Class Form1
         Me.GroupBox14.Controls.Add(Me.fxrl)
         Me.GroupBox14.Controls.Add(Me.fxrrev)
         Me.GroupBox14.Controls.Add(Me.fxreng)
-        Me.GroupBox14.Location = New System.Drawing.Point(288, 248)
+        Me.GroupBox14.Location = New System.Drawing.Point(288, 264)
         Me.GroupBox14.Name = "GroupBox14"
-        Me.GroupBox14.Size = New System.Drawing.Size(130, 92)
+        Me.GroupBox14.Size = New System.Drawing.Size(130, 100)
         Me.GroupBox14.TabIndex = 64
         Me.GroupBox14.TabStop = False
         Me.GroupBox14.Text = "FXR"
@@ -786,7 +786,7 @@ Partial Class Form1
         'fxreng
         '
         Me.fxreng.AutoSize = True
-        Me.fxreng.Location = New System.Drawing.Point(8, 19)
+        Me.fxreng.Location = New System.Drawing.Point(8, 22)
         Me.fxreng.Name = "fxreng"
         Me.fxreng.Size = New System.Drawing.Size(59, 17)
         Me.fxreng.TabIndex = 65
@@ -796,7 +796,7 @@ Partial Class Form1
         'fxrrev
         '
         Me.fxrrev.AutoSize = True
-        Me.fxrrev.Location = New System.Drawing.Point(8, 42)
+        Me.fxrrev.Location = New System.Drawing.Point(8, 46)
         Me.fxrrev.Name = "fxrrev"
         Me.fxrrev.Size = New System.Drawing.Size(79, 17)
         Me.fxrrev.TabIndex = 66
@@ -805,14 +805,14 @@ Partial Class Form1
         '
         'fxrl
         '
-        Me.fxrl.Location = New System.Drawing.Point(8, 64)
+        Me.fxrl.Location = New System.Drawing.Point(8, 70)
         Me.fxrl.Name = "fxrl"
         Me.fxrl.Size = New System.Drawing.Size(55, 20)
         Me.fxrl.TabIndex = 67
         '
         'fxrh
         '
-        Me.fxrh.Location = New System.Drawing.Point(67, 64)
+        Me.fxrh.Location = New System.Drawing.Point(67, 70)
         Me.fxrh.Name = "fxrh"
         Me.fxrh.Size = New System.Drawing.Size(55, 20)
         Me.fxrh.TabIndex = 68
@@ -823,9 +823,9 @@ Partial Class Form1
         Me.GroupBox19.Controls.Add(Me.xrrl)
         Me.GroupBox19.Controls.Add(Me.xrrrev)
         Me.GroupBox19.Controls.Add(Me.xrreng)
-        Me.GroupBox19.Location = New System.Drawing.Point(426, 248)
+        Me.GroupBox19.Location = New System.Drawing.Point(426, 264)
         Me.GroupBox19.Name = "GroupBox19"
-        Me.GroupBox19.Size = New System.Drawing.Size(130, 92)
+        Me.GroupBox19.Size = New System.Drawing.Size(130, 100)
         Me.GroupBox19.TabIndex = 69
         Me.GroupBox19.TabStop = False
         Me.GroupBox19.Text = "XRR"
@@ -833,7 +833,7 @@ Partial Class Form1
         'xrreng
         '
         Me.xrreng.AutoSize = True
-        Me.xrreng.Location = New System.Drawing.Point(8, 19)
+        Me.xrreng.Location = New System.Drawing.Point(8, 22)
         Me.xrreng.Name = "xrreng"
         Me.xrreng.Size = New System.Drawing.Size(59, 17)
         Me.xrreng.TabIndex = 70
@@ -843,7 +843,7 @@ Partial Class Form1
         'xrrrev
         '
         Me.xrrrev.AutoSize = True
-        Me.xrrrev.Location = New System.Drawing.Point(8, 42)
+        Me.xrrrev.Location = New System.Drawing.Point(8, 46)
         Me.xrrrev.Name = "xrrrev"
         Me.xrrrev.Size = New System.Drawing.Size(79, 17)
         Me.xrrrev.TabIndex = 71
@@ -852,14 +852,14 @@ Partial Class Form1
         '
         'xrrl
         '
-        Me.xrrl.Location = New System.Drawing.Point(8, 64)
+        Me.xrrl.Location = New System.Drawing.Point(8, 70)
         Me.xrrl.Name = "xrrl"
         Me.xrrl.Size = New System.Drawing.Size(55, 20)
         Me.xrrl.TabIndex = 72
         '
         'xrrh
         '
-        Me.xrrh.Location = New System.Drawing.Point(67, 64)
+        Me.xrrh.Location = New System.Drawing.Point(67, 70)
         Me.xrrh.Name = "xrrh"
         Me.xrrh.Size = New System.Drawing.Size(55, 20)
         Me.xrrh.TabIndex = 73
@@ -870,9 +870,9 @@ Partial Class Form1
         Me.GroupBox13.Controls.Add(Me.fzrl)
         Me.GroupBox13.Controls.Add(Me.fzrrev)
         Me.GroupBox13.Controls.Add(Me.fzreng)
-        Me.GroupBox13.Location = New System.Drawing.Point(564, 248)
+        Me.GroupBox13.Location = New System.Drawing.Point(564, 264)
         Me.GroupBox13.Name = "GroupBox13"
-        Me.GroupBox13.Size = New System.Drawing.Size(130, 92)
+        Me.GroupBox13.Size = New System.Drawing.Size(130, 100)
         Me.GroupBox13.TabIndex = 74
         Me.GroupBox13.TabStop = False
         Me.GroupBox13.Text = "FZR"
@@ -880,7 +880,7 @@ Partial Class Form1
         'fzreng
         '
         Me.fzreng.AutoSize = True
-        Me.fzreng.Location = New System.Drawing.Point(8, 19)
+        Me.fzreng.Location = New System.Drawing.Point(8, 22)
         Me.fzreng.Name = "fzreng"
         Me.fzreng.Size = New System.Drawing.Size(59, 17)
         Me.fzreng.TabIndex = 75
@@ -890,7 +890,7 @@ Partial Class Form1
         'fzrrev
         '
         Me.fzrrev.AutoSize = True
-        Me.fzrrev.Location = New System.Drawing.Point(8, 42)
+        Me.fzrrev.Location = New System.Drawing.Point(8, 46)
         Me.fzrrev.Name = "fzrrev"
         Me.fzrrev.Size = New System.Drawing.Size(79, 17)
         Me.fzrrev.TabIndex = 76
@@ -899,14 +899,14 @@ Partial Class Form1
         '
         'fzrl
         '
-        Me.fzrl.Location = New System.Drawing.Point(8, 64)
+        Me.fzrl.Location = New System.Drawing.Point(8, 70)
         Me.fzrl.Name = "fzrl"
         Me.fzrl.Size = New System.Drawing.Size(55, 20)
         Me.fzrl.TabIndex = 77
         '
         'fzrh
         '
-        Me.fzrh.Location = New System.Drawing.Point(67, 64)
+        Me.fzrh.Location = New System.Drawing.Point(67, 70)
         Me.fzrh.Name = "fzrh"
         Me.fzrh.Size = New System.Drawing.Size(55, 20)
         Me.fzrh.TabIndex = 78
@@ -917,9 +917,9 @@ Partial Class Form1
         Me.GroupBox18.Controls.Add(Me.mrtl)
         Me.GroupBox18.Controls.Add(Me.mrtrev)
         Me.GroupBox18.Controls.Add(Me.mrteng)
-        Me.GroupBox18.Location = New System.Drawing.Point(12, 348)
+        Me.GroupBox18.Location = New System.Drawing.Point(12, 372)
         Me.GroupBox18.Name = "GroupBox18"
-        Me.GroupBox18.Size = New System.Drawing.Size(130, 92)
+        Me.GroupBox18.Size = New System.Drawing.Size(130, 100)
         Me.GroupBox18.TabIndex = 79
         Me.GroupBox18.TabStop = False
         Me.GroupBox18.Text = "MRT"
@@ -927,7 +927,7 @@ Partial Class Form1
         'mrteng
         '
         Me.mrteng.AutoSize = True
-        Me.mrteng.Location = New System.Drawing.Point(8, 19)
+        Me.mrteng.Location = New System.Drawing.Point(8, 22)
         Me.mrteng.Name = "mrteng"
         Me.mrteng.Size = New System.Drawing.Size(59, 17)
         Me.mrteng.TabIndex = 80
@@ -937,7 +937,7 @@ Partial Class Form1
         'mrtrev
         '
         Me.mrtrev.AutoSize = True
-        Me.mrtrev.Location = New System.Drawing.Point(8, 42)
+        Me.mrtrev.Location = New System.Drawing.Point(8, 46)
         Me.mrtrev.Name = "mrtrev"
         Me.mrtrev.Size = New System.Drawing.Size(79, 17)
         Me.mrtrev.TabIndex = 81
@@ -946,14 +946,14 @@ Partial Class Form1
         '
         'mrtl
         '
-        Me.mrtl.Location = New System.Drawing.Point(8, 64)
+        Me.mrtl.Location = New System.Drawing.Point(8, 70)
         Me.mrtl.Name = "mrtl"
         Me.mrtl.Size = New System.Drawing.Size(55, 20)
         Me.mrtl.TabIndex = 82
         '
         'mrth
         '
-        Me.mrth.Location = New System.Drawing.Point(67, 64)
+        Me.mrth.Location = New System.Drawing.Point(67, 70)
         Me.mrth.Name = "mrth"
         Me.mrth.Size = New System.Drawing.Size(55, 20)
         Me.mrth.TabIndex = 83
@@ -964,9 +964,9 @@ Partial Class Form1
         Me.GroupBox12.Controls.Add(Me.fbml)
         Me.GroupBox12.Controls.Add(Me.fbmrev)
         Me.GroupBox12.Controls.Add(Me.fbmeng)
-        Me.GroupBox12.Location = New System.Drawing.Point(150, 348)
+        Me.GroupBox12.Location = New System.Drawing.Point(150, 372)
         Me.GroupBox12.Name = "GroupBox12"
-        Me.GroupBox12.Size = New System.Drawing.Size(130, 92)
+        Me.GroupBox12.Size = New System.Drawing.Size(130, 100)
         Me.GroupBox12.TabIndex = 84
         Me.GroupBox12.TabStop = False
         Me.GroupBox12.Text = "FBM"
@@ -974,7 +974,7 @@ Partial Class Form1
         'fbmeng
         '
         Me.fbmeng.AutoSize = True
-        Me.fbmeng.Location = New System.Drawing.Point(8, 19)
+        Me.fbmeng.Location = New System.Drawing.Point(8, 22)
         Me.fbmeng.Name = "fbmeng"
         Me.fbmeng.Size = New System.Drawing.Size(59, 17)
         Me.fbmeng.TabIndex = 85
@@ -984,7 +984,7 @@ Partial Class Form1
         'fbmrev
         '
         Me.fbmrev.AutoSize = True
-        Me.fbmrev.Location = New System.Drawing.Point(8, 42)
+        Me.fbmrev.Location = New System.Drawing.Point(8, 46)
         Me.fbmrev.Name = "fbmrev"
         Me.fbmrev.Size = New System.Drawing.Size(79, 17)
         Me.fbmrev.TabIndex = 86
@@ -993,14 +993,14 @@ Partial Class Form1
         '
         'fbml
         '
-        Me.fbml.Location = New System.Drawing.Point(8, 64)
+        Me.fbml.Location = New System.Drawing.Point(8, 70)
         Me.fbml.Name = "fbml"
         Me.fbml.Size = New System.Drawing.Size(55, 20)
         Me.fbml.TabIndex = 87
         '
         'fbmh
         '
-        Me.fbmh.Location = New System.Drawing.Point(67, 64)
+        Me.fbmh.Location = New System.Drawing.Point(67, 70)
         Me.fbmh.Name = "fbmh"
         Me.fbmh.Size = New System.Drawing.Size(55, 20)
         Me.fbmh.TabIndex = 88
@@ -1011,9 +1011,9 @@ Partial Class Form1
         Me.GroupBox17.Controls.Add(Me.foxl)
         Me.GroupBox17.Controls.Add(Me.foxrev)
         Me.GroupBox17.Controls.Add(Me.foxeng)
-        Me.GroupBox17.Location = New System.Drawing.Point(288, 348)
+        Me.GroupBox17.Location = New System.Drawing.Point(288, 372)
         Me.GroupBox17.Name = "GroupBox17"
-        Me.GroupBox17.Size = New System.Drawing.Size(130, 92)
+        Me.GroupBox17.Size = New System.Drawing.Size(130, 100)
         Me.GroupBox17.TabIndex = 89
         Me.GroupBox17.TabStop = False
         Me.GroupBox17.Text = "FOX"
@@ -1021,7 +1021,7 @@ Partial Class Form1
         'foxeng
         '
         Me.foxeng.AutoSize = True
-        Me.foxeng.Location = New System.Drawing.Point(8, 19)
+        Me.foxeng.Location = New System.Drawing.Point(8, 22)
         Me.foxeng.Name = "foxeng"
         Me.foxeng.Size = New System.Drawing.Size(59, 17)
         Me.foxeng.TabIndex = 90
@@ -1031,7 +1031,7 @@ Partial Class Form1
         'foxrev
         '
         Me.foxrev.AutoSize = True
-        Me.foxrev.Location = New System.Drawing.Point(8, 42)
+        Me.foxrev.Location = New System.Drawing.Point(8, 46)
         Me.foxrev.Name = "foxrev"
         Me.foxrev.Size = New System.Drawing.Size(79, 17)
         Me.foxrev.TabIndex = 91
@@ -1040,14 +1040,14 @@ Partial Class Form1
         '
         'foxl
         '
-        Me.foxl.Location = New System.Drawing.Point(8, 64)
+        Me.foxl.Location = New System.Drawing.Point(8, 70)
         Me.foxl.Name = "foxl"
         Me.foxl.Size = New System.Drawing.Size(55, 20)
         Me.foxl.TabIndex = 92
         '
         'foxh
         '
-        Me.foxh.Location = New System.Drawing.Point(67, 64)
+        Me.foxh.Location = New System.Drawing.Point(67, 70)
         Me.foxh.Name = "foxh"
         Me.foxh.Size = New System.Drawing.Size(55, 20)
         Me.foxh.TabIndex = 93
@@ -1058,9 +1058,9 @@ Partial Class Form1
         Me.GroupBox11.Controls.Add(Me.fo8l)
         Me.GroupBox11.Controls.Add(Me.fo8rev)
         Me.GroupBox11.Controls.Add(Me.fo8eng)
-        Me.GroupBox11.Location = New System.Drawing.Point(426, 348)
+        Me.GroupBox11.Location = New System.Drawing.Point(426, 372)
         Me.GroupBox11.Name = "GroupBox11"
-        Me.GroupBox11.Size = New System.Drawing.Size(130, 92)
+        Me.GroupBox11.Size = New System.Drawing.Size(130, 100)
         Me.GroupBox11.TabIndex = 94
         Me.GroupBox11.TabStop = False
         Me.GroupBox11.Text = "FO8"
@@ -1068,7 +1068,7 @@ Partial Class Form1
         'fo8eng
         '
         Me.fo8eng.AutoSize = True
-        Me.fo8eng.Location = New System.Drawing.Point(8, 19)
+        Me.fo8eng.Location = New System.Drawing.Point(8, 22)
         Me.fo8eng.Name = "fo8eng"
         Me.fo8eng.Size = New System.Drawing.Size(59, 17)
         Me.fo8eng.TabIndex = 95
@@ -1078,7 +1078,7 @@ Partial Class Form1
         'fo8rev
         '
         Me.fo8rev.AutoSize = True
-        Me.fo8rev.Location = New System.Drawing.Point(8, 42)
+        Me.fo8rev.Location = New System.Drawing.Point(8, 46)
         Me.fo8rev.Name = "fo8rev"
         Me.fo8rev.Size = New System.Drawing.Size(79, 17)
         Me.fo8rev.TabIndex = 96
@@ -1087,23 +1087,23 @@ Partial Class Form1
         '
         'fo8l
         '
-        Me.fo8l.Location = New System.Drawing.Point(8, 64)
+        Me.fo8l.Location = New System.Drawing.Point(8, 70)
         Me.fo8l.Name = "fo8l"
         Me.fo8l.Size = New System.Drawing.Size(55, 20)
         Me.fo8l.TabIndex = 97
         '
         'fo8h
         '
-        Me.fo8h.Location = New System.Drawing.Point(67, 64)
+        Me.fo8h.Location = New System.Drawing.Point(67, 70)
         Me.fo8h.Name = "fo8h"
         Me.fo8h.Size = New System.Drawing.Size(55, 20)
         Me.fo8h.TabIndex = 98
         '
         'GroupBox16
         '
-        Me.GroupBox16.Location = New System.Drawing.Point(564, 348)
+        Me.GroupBox16.Location = New System.Drawing.Point(564, 372)
         Me.GroupBox16.Name = "GroupBox16"
-        Me.GroupBox16.Size = New System.Drawing.Size(130, 92)
+        Me.GroupBox16.Size = New System.Drawing.Size(130, 100)
         Me.GroupBox16.TabIndex = 99
         Me.GroupBox16.TabStop = False
         Me.GroupBox16.Visible = False
@@ -1111,7 +1111,7 @@ Partial Class Form1
         'Label4
         '
         Me.Label4.AutoSize = True
-        Me.Label4.Location = New System.Drawing.Point(564, 360)
+        Me.Label4.Location = New System.Drawing.Point(564, 384)
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(118, 13)
         Me.Label4.TabIndex = 100
@@ -1120,7 +1120,7 @@ Partial Class Form1
         'Label7
         '
         Me.Label7.AutoSize = True
-        Me.Label7.Location = New System.Drawing.Point(564, 380)
+        Me.Label7.Location = New System.Drawing.Point(564, 404)
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(0, 13)
         Me.Label7.TabIndex = 101
@@ -1138,9 +1138,9 @@ Partial Class Form1
         Me.GroupBox21.Controls.Add(Me.Label8)
         Me.GroupBox21.Controls.Add(Me.ComboBox2)
         Me.GroupBox21.Controls.Add(Me.Label5)
-        Me.GroupBox21.Location = New System.Drawing.Point(12, 450)
+        Me.GroupBox21.Location = New System.Drawing.Point(12, 486)
         Me.GroupBox21.Name = "GroupBox21"
-        Me.GroupBox21.Size = New System.Drawing.Size(682, 130)
+        Me.GroupBox21.Size = New System.Drawing.Size(682, 150)
         Me.GroupBox21.TabIndex = 102
         Me.GroupBox21.TabStop = False
         Me.GroupBox21.Text = "Settings"
@@ -1148,7 +1148,7 @@ Partial Class Form1
         'Label5
         '
         Me.Label5.AutoSize = True
-        Me.Label5.Location = New System.Drawing.Point(8, 24)
+        Me.Label5.Location = New System.Drawing.Point(8, 30)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(25, 13)
         Me.Label5.TabIndex = 0
@@ -1159,7 +1159,7 @@ Partial Class Form1
         Me.ComboBox2.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.ComboBox2.FormattingEnabled = True
         Me.ComboBox2.Items.AddRange(New Object() {"A", "B", "C", "D", "E", "F", "G", "H", "I", "J", "K", "L", "M", "N", "O", "P", "Q", "R", "S", "T", "U", "V", "W", "X", "Y", "Z"})
-        Me.ComboBox2.Location = New System.Drawing.Point(110, 20)
+        Me.ComboBox2.Location = New System.Drawing.Point(110, 26)
         Me.ComboBox2.Name = "ComboBox2"
         Me.ComboBox2.Size = New System.Drawing.Size(121, 21)
         Me.ComboBox2.TabIndex = 1
@@ -1167,7 +1167,7 @@ Partial Class Form1
         'Label8
         '
         Me.Label8.AutoSize = True
-        Me.Label8.Location = New System.Drawing.Point(8, 58)
+        Me.Label8.Location = New System.Drawing.Point(8, 70)
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(34, 13)
         Me.Label8.TabIndex = 2
@@ -1176,7 +1176,7 @@ Partial Class Form1
         'TrackBar1
         '
         Me.TrackBar1.LargeChange = 10
-        Me.TrackBar1.Location = New System.Drawing.Point(104, 50)
+        Me.TrackBar1.Location = New System.Drawing.Point(104, 62)
         Me.TrackBar1.Maximum = 500
         Me.TrackBar1.Minimum = 10
         Me.TrackBar1.Name = "TrackBar1"
@@ -1188,7 +1188,7 @@ Partial Class Form1
         'Label9
         '
         Me.Label9.AutoSize = True
-        Me.Label9.Location = New System.Drawing.Point(360, 58)
+        Me.Label9.Location = New System.Drawing.Point(360, 70)
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(91, 13)
         Me.Label9.TabIndex = 4
@@ -1197,7 +1197,7 @@ Partial Class Form1
         'Label10
         '
         Me.Label10.AutoSize = True
-        Me.Label10.Location = New System.Drawing.Point(8, 100)
+        Me.Label10.Location = New System.Drawing.Point(8, 116)
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(76, 13)
         Me.Label10.TabIndex = 5
@@ -1205,7 +1205,7 @@ Partial Class Form1
         '
         'TextBox1
         '
-        Me.TextBox1.Location = New System.Drawing.Point(110, 96)
+        Me.TextBox1.Location = New System.Drawing.Point(110, 112)
         Me.TextBox1.Name = "TextBox1"
         Me.TextBox1.Size = New System.Drawing.Size(121, 20)
         Me.TextBox1.TabIndex = 6
@@ -1213,7 +1213,7 @@ Partial Class Form1
         'Label11
         '
         Me.Label11.AutoSize = True
-        Me.Label11.Location = New System.Drawing.Point(470, 24)
+        Me.Label11.Location = New System.Drawing.Point(470, 30)
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(76, 13)
         Me.Label11.TabIndex = 7
@@ -1224,7 +1224,7 @@ Partial Class Form1
         Me.ComboBox3.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.ComboBox3.FormattingEnabled = True
         Me.ComboBox3.Items.AddRange(New Object() {"Num Lock", "Caps Lock", "Scroll Lock", "Home", "PageUp", "PageDown", "End", "A", "B", "C", "D", "E", "F", "G", "H", "I", "J", "K", "L", "M", "N", "O", "P", "Q", "R", "S", "T", "U", "V", "W", "X", "Y", "Z"})
-        Me.ComboBox3.Location = New System.Drawing.Point(553, 20)
+        Me.ComboBox3.Location = New System.Drawing.Point(553, 26)
         Me.ComboBox3.Name = "ComboBox3"
         Me.ComboBox3.Size = New System.Drawing.Size(121, 21)
         Me.ComboBox3.TabIndex = 8
@@ -1232,7 +1232,7 @@ Partial Class Form1
         'Label6
         '
         Me.Label6.AutoSize = True
-        Me.Label6.Location = New System.Drawing.Point(470, 100)
+        Me.Label6.Location = New System.Drawing.Point(470, 116)
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(38, 13)
         Me.Label6.TabIndex = 9
@@ -1243,7 +1243,7 @@ Partial Class Form1
         Me.ComboBox1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.ComboBox1.FormattingEnabled = True
         Me.ComboBox1.Items.AddRange(New Object() {"1", "2", "3", "4"})
-        Me.ComboBox1.Location = New System.Drawing.Point(553, 96)
+        Me.ComboBox1.Location = New System.Drawing.Point(553, 112)
         Me.ComboBox1.Name = "ComboBox1"
         Me.ComboBox1.Size = New System.Drawing.Size(121, 21)
         Me.ComboBox1.TabIndex = 10
@@ -1257,7 +1257,7 @@ Partial Class Form1
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(706, 592)
+        Me.ClientSize = New System.Drawing.Size(706, 648)
         Me.Controls.Add(Me.GroupBox21)
         Me.Controls.Add(Me.GroupBox11)
         Me.Controls.Add(Me.GroupBox17)

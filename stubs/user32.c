@@ -24,8 +24,8 @@ typedef intptr_t (*HOOKPROC)(int nCode, intptr_t wParam, intptr_t lParam);
 
 static unsigned char toggled[256];
 static HOOKPROC hook;
-static uint32_t installer; /* a control made on the thread that set the hook, 0 if none */
-static uint32_t deliverer; /* a MethodInvoker that runs deliver */
+static uint32_t hook_thread;    /* a control made on the thread that set the hook */
+static uint32_t deliver_invoker; /* a MethodInvoker that runs deliver */
 static int pressed;
 
 static void say(const char *call, int value)
@@ -55,18 +55,17 @@ static int read_line(char *line, int size)
     return got == 1 || length > 0;
 }
 
-/* Hands the press to the hook on a thread of its own, known to Mono only while it lives, so that a
- * reader waiting on standard input doesn't stop the runtime at exit. */
-static void *deliver_once(void *unused)
+/* Runs deliver through Control.Invoke on the hook's thread, from a thread known to Mono only while
+ * it lives, so that the reader waiting on standard input doesn't hold the runtime up at exit. */
+static void *deliver_on_hook_thread(void *unused)
 {
+    MonoObject *control;
+    void *args[1];
     mono_thread_attach(mono_get_root_domain());
-    if (installer) {
-        MonoObject *control = mono_gchandle_get_target(installer);
-        void *args[1] = { mono_gchandle_get_target(deliverer) };
-        mono_runtime_invoke(mono_class_get_method_from_name(mono_object_get_class(control), "Invoke", 1), control, args, NULL);
-    } else {
-        deliver();
-    }
+    control = mono_gchandle_get_target(hook_thread);
+    args[0] = mono_gchandle_get_target(deliver_invoker);
+    mono_runtime_invoke(mono_class_get_method_from_name(mono_object_get_class(control), "Invoke", 1), control, args, NULL);
+    mono_thread_detach(mono_thread_current());
     return NULL;
 }
 
@@ -76,7 +75,7 @@ static void *read_keys(void *unused)
     pthread_t delivery;
     while (read_line(line, sizeof line)) {
         pressed = atoi(line) & 255;
-        pthread_create(&delivery, NULL, deliver_once, NULL);
+        pthread_create(&delivery, NULL, deliver_on_hook_thread, NULL);
         pthread_join(delivery, NULL);
         /* The hook sees the press before it flips the toggle state. */
         toggled[pressed] ^= 1;
@@ -85,27 +84,23 @@ static void *read_keys(void *unused)
 }
 
 /* Makes a control on the calling thread, through which the key presses reach the hook there. */
-static void make_installer(void)
+static void mark_hook_thread(void)
 {
     MonoImage *forms = mono_image_loaded("System.Windows.Forms");
-    MonoClass *control = forms ? mono_class_from_name(forms, "System.Windows.Forms", "Control") : NULL;
-    MonoObject *marshal;
-    if (installer)
-        mono_gchandle_free(installer);
-    installer = 0;
-    if (!control)
-        return;
-    marshal = mono_object_new(mono_domain_get(), control);
-    mono_runtime_object_init(marshal);
-    mono_runtime_invoke(mono_class_get_method_from_name(control, "CreateControl", 0), marshal, NULL, NULL);
-    installer = mono_gchandle_new(marshal, 0);
-    if (!deliverer) {
+    MonoClass *control = mono_class_from_name(forms, "System.Windows.Forms", "Control");
+    MonoObject *made = mono_object_new(mono_domain_get(), control);
+    mono_runtime_object_init(made);
+    mono_runtime_invoke(mono_class_get_method_from_name(control, "CreateControl", 0), made, NULL, NULL);
+    if (hook_thread)
+        mono_gchandle_free(hook_thread);
+    hook_thread = mono_gchandle_new(made, 0);
+    if (!deliver_invoker) {
         MonoClass *invoker = mono_class_from_name(forms, "System.Windows.Forms", "MethodInvoker");
         MonoClass *interop = mono_class_from_name(mono_get_corlib(), "System.Runtime.InteropServices", "Marshal");
         void *function = deliver;
         void *args[2] = { &function, mono_type_get_object(mono_domain_get(), mono_class_get_type(invoker)) };
         MonoMethod *make = mono_class_get_method_from_name(interop, "GetDelegateForFunctionPointer", 2);
-        deliverer = mono_gchandle_new(mono_runtime_invoke(make, NULL, args, NULL), 0);
+        deliver_invoker = mono_gchandle_new(mono_runtime_invoke(make, NULL, args, NULL), 0);
     }
 }
 
@@ -129,7 +124,7 @@ void *SetWindowsHookExA(int idHook, HOOKPROC lpfn, void *hMod, int dwThreadId)
     say("SetWindowsHookEx", idHook);
     if (idHook != WH_KEYBOARD_LL)
         return NULL;
-    make_installer();
+    mark_hook_thread();
     hook = lpfn;
     if (!reader)
         pthread_create(&reader, NULL, read_keys, NULL);

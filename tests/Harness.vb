@@ -126,6 +126,16 @@ Module Harness
         Return said.ToString()
     End Function
 
+    ''' <summary>Runs WithForm's steps while the game's stand-in sends to the port of these settings.</summary>
+    Public Sub WithGame(ByVal steps As Action(Of Form1, Process), ByVal ParamArray settings As String())
+        Dim game = StartGame(WriteSettings(settings))
+        Try
+            WithForm(Sub(form) steps(form, game))
+        Finally
+            If Not game.HasExited Then game.Kill()
+        End Try
+    End Sub
+
     ''' <summary>Starts the game's stand-in; each "CAR RPM" line on its input goes to the port.</summary>
     Public Function StartGame(ByVal port As Integer) As Process
         Dim game = Process.Start(New ProcessStartInfo(Path.Combine(Application.StartupPath, "LFS"), port) With {.UseShellExecute = False, .RedirectStandardInput = True})

@@ -2,29 +2,23 @@
 Public Class KeyTests
     <Fact>
     Public Sub ActivationKeyTogglesTheLimiterWhileTheGameRuns()
-        Dim game = StartGame(WriteSettings())
-        Try
-            WithForm(
-                Sub(form)
-                    Press(Keys.A)
-                    Press(Keys.Home)
-                    Assert.True(WaitFor(Function() form.Label2.Text = "Enabled"))
-                    Assert.Equal({True, True, False, False, False}, {form.Timer4.Enabled, form.Timer5.Enabled, form.Button1.Enabled, form.ComboBox1.Enabled, form.ComboBox2.Enabled})
-                    Press(Keys.Home)
-                    Assert.True(WaitFor(Function() form.Label2.Text = "Disabled"))
-                    Assert.Equal({False, False, True, True, True}, {form.Timer4.Enabled, form.Timer5.Enabled, form.Button1.Enabled, form.ComboBox1.Enabled, form.ComboBox2.Enabled})
-                    Assert.Empty(Messages)
-                End Sub)
-        Finally
-            game.Kill()
-        End Try
+        WithGame(
+            Sub(form, game)
+                Press(Keys.A)
+                Press(Keys.Home)
+                Assert.True(WaitFor(Function() form.Label2.Text = "Enabled"))
+                Assert.Equal({True, True, False, False, False}, {form.Timer4.Enabled, form.Timer5.Enabled, form.Button1.Enabled, form.ComboBox1.Enabled, form.ComboBox2.Enabled})
+                Press(Keys.Home)
+                Assert.True(WaitFor(Function() form.Label2.Text = "Disabled"))
+                Assert.Equal({False, False, True, True, True}, {form.Timer4.Enabled, form.Timer5.Enabled, form.Button1.Enabled, form.ComboBox1.Enabled, form.ComboBox2.Enabled})
+                Assert.Empty(Messages)
+            End Sub)
     End Sub
 
     <Fact>
     Public Sub ActivationKeyAfterTheGameQuitSaysLfsNotRunning()
-        Dim game = StartGame(WriteSettings())
-        WithForm(
-            Sub(form)
+        WithGame(
+            Sub(form, game)
                 Press(Keys.Home)
                 Press(Keys.Home)
                 Assert.True(WaitFor(Function() form.Label2.Text = "Disabled" And Not form.Timer5.Enabled))
@@ -39,9 +33,8 @@ Public Class KeyTests
 
     <Fact>
     Public Sub ActivationKeyAfterTheGameQuitWhileEnabledDisablesAndTurnsTheToggleOff()
-        Dim game = StartGame(WriteSettings())
-        WithForm(
-            Sub(form)
+        WithGame(
+            Sub(form, game)
                 Press(Keys.Home)
                 Assert.True(WaitFor(Function() form.Label2.Text = "Enabled"))
                 game.Kill()
@@ -58,21 +51,16 @@ Public Class KeyTests
 
     <Fact>
     Public Sub LimiterKeystrokesFromTelemetryReachKeybdEvent()
-        Dim game = StartGame(WriteSettings("XRT=0,1,7100,7500"))
-        Try
-            WithForm(
-                Sub(form)
-                    Press(Keys.Home)
-                    Assert.True(WaitFor(Function() form.Label2.Text = "Enabled"))
-                    Dim said = StandIn(
-                        Sub()
-                            game.StandardInput.WriteLine("XRT 7600")
-                            WaitFor(Function() False, 1)
-                        End Sub)
-                    Assert.StartsWith("keybd_event 73 down" & vbLf & "keybd_event 73 up" & vbLf, said)
-                End Sub)
-        Finally
-            game.Kill()
-        End Try
+        WithGame(
+            Sub(form, game)
+                Press(Keys.Home)
+                Assert.True(WaitFor(Function() form.Label2.Text = "Enabled"))
+                Dim said = StandIn(
+                    Sub()
+                        game.StandardInput.WriteLine("XRT 7600")
+                        WaitFor(Function() False, 1)
+                    End Sub)
+                Assert.StartsWith("keybd_event 73 down" & vbLf & "keybd_event 73 up" & vbLf, said)
+            End Sub, "XRT=0,1,7100,7500")
     End Sub
 End Class

@@ -6,17 +6,12 @@ Public Class LimiterTests
     Private Const Tap As String = "keybd_event 73 down" & vbLf & "keybd_event 73 up" & vbLf
 
     Private Sub WithLimiterOn(ByVal steps As Action(Of Form1), ByVal ParamArray settings As String())
-        Dim game = StartGame(WriteSettings(settings))
-        Try
-            WithForm(
-                Sub(form)
-                    Press(Keys.Home)
-                    Assert.True(WaitFor(Function() form.Label2.Text = "Enabled"))
-                    steps(form)
-                End Sub)
-        Finally
-            game.Kill()
-        End Try
+        WithGame(
+            Sub(form, game)
+                Press(Keys.Home)
+                Assert.True(WaitFor(Function() form.Label2.Text = "Enabled"))
+                steps(form)
+            End Sub, settings)
     End Sub
 
     ''' <summary>What one tick of the timer's handler sends for this car at these revs.</summary>

@@ -2,22 +2,17 @@
 Public Class TelemetryTests
     <Fact>
     Public Sub TelemetryShowsRpmAndCarAndFeedsTheLimiter()
-        Dim game = StartGame(WriteSettings())
-        Try
-            WithForm(
-                Sub(form)
-                    game.StandardInput.WriteLine("XRT 7600")
-                    Assert.True(WaitFor(Function() form.Label1.Text = "RPM: 7600"))
-                    Assert.Equal({"Car: XRT", "XRT"}, {form.Label3.Text, Field(form, "veh")})
-                    Assert.Equal(7600, Field(form, "newvalue"))
-                    game.StandardInput.WriteLine("FZ5 5400.7")
-                    Assert.True(WaitFor(Function() form.Label1.Text = "RPM: 5400"))
-                    Assert.Equal({"Car: FZ5", "FZ5"}, {form.Label3.Text, Field(form, "veh")})
-                    Assert.Equal(5400, Field(form, "newvalue"))
-                End Sub)
-        Finally
-            game.Kill()
-        End Try
+        WithGame(
+            Sub(form, game)
+                game.StandardInput.WriteLine("XRT 7600")
+                Assert.True(WaitFor(Function() form.Label1.Text = "RPM: 7600"))
+                Assert.Equal({"Car: XRT", "XRT"}, {form.Label3.Text, Field(form, "veh")})
+                Assert.Equal(7600, Field(form, "newvalue"))
+                game.StandardInput.WriteLine("FZ5 5400.7")
+                Assert.True(WaitFor(Function() form.Label1.Text = "RPM: 5400"))
+                Assert.Equal({"Car: FZ5", "FZ5"}, {form.Label3.Text, Field(form, "veh")})
+                Assert.Equal(5400, Field(form, "newvalue"))
+            End Sub)
     End Sub
 
     <Fact>

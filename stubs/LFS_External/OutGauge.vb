@@ -40,7 +40,7 @@ Namespace OutGauge
                     Dim sender As New IPEndPoint(IPAddress.Any, 0)
                     Do
                         Dim data As Byte() = client.Receive(sender)
-                        If data.Length >= 20 Then RaiseEvent OutGauge_Received(New Packets.OutGaugePack(data))
+                        If data.Length = 92 Or data.Length = 96 Then RaiseEvent OutGauge_Received(New Packets.OutGaugePack(data))
                     Loop
                 End Sub)
             receiver.IsBackground = True
