@@ -1,6 +1,6 @@
 ''' <summary>
 ''' The limiter's rules, with the activation key on: the handlers of Timer5 (update_high_revs) and
-''' Timer4 (update_low_revs) are called as the timers would, for the car and revs that telemetry sets.
+''' Timer4 (update_low_revs) are called as the timers would, with the car and revs set as telemetry sets them.
 ''' </summary>
 Public Class LimiterTests
     Private Const Tap As String = "keybd_event 73 down" & vbLf & "keybd_event 73 up" & vbLf
