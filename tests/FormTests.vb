@@ -58,7 +58,7 @@ Public Class FormTests
         WithForm(
             Sub(form)
                 form.TrackBar1.Value = 320
-                GetType(TrackBar).GetMethod("OnScroll", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form.TrackBar1, {EventArgs.Empty})
+                GetType(TrackBar).GetMethod("OnScroll", Hidden).Invoke(form.TrackBar1, {EventArgs.Empty})
                 Assert.Equal("320 Milliseconds", form.Label9.Text)
                 Assert.Equal(320, form.Timer5.Interval)
             End Sub)

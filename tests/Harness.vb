@@ -18,6 +18,8 @@ Module Harness
     Private Declare Function read Lib "libc" (ByVal fd As Integer, <Out> ByVal buffer As Byte(), ByVal count As IntPtr) As IntPtr
     Private Declare Function write Lib "libc" (ByVal fd As Integer, ByVal buffer As Byte(), ByVal count As IntPtr) As IntPtr
 
+    ''' <summary>Finds the private members of Form1 and of the controls that tests reach into.</summary>
+    Public Const Hidden As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
     Public ReadOnly Cars As String() = {"UF1", "XFG", "XRG", "LX4", "LX6", "RB4", "FXO", "XRT", "RAC", "FZ5", "UFR", "XFR", "FXR", "XRR", "FZR", "MRT", "FBM", "FOX", "FO8"}
     Public ReadOnly SettingsPath As String = Path.Combine(Application.StartupPath, "settings.ini")
     Public ReadOnly Messages As New List(Of String)
@@ -82,7 +84,7 @@ Module Harness
         AddHandler watcher.Tick,
             Sub()
                 For Each box In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
-                    Messages.Add(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box))
+                    Messages.Add(box.GetType().GetField("msgbox_text", Hidden).GetValue(box))
                     box.Close()
                 Next
             End Sub
@@ -144,15 +146,15 @@ Module Harness
     End Function
 
     Public Function Field(ByVal form As Form1, ByVal name As String) As Object
-        Return GetType(Form1).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(form)
+        Return GetType(Form1).GetField(name, Hidden).GetValue(form)
     End Function
 
     Public Sub SetField(ByVal form As Form1, ByVal name As String, ByVal value As Object)
-        GetType(Form1).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(form, value)
+        GetType(Form1).GetField(name, Hidden).SetValue(form, value)
     End Sub
 
     ''' <summary>Calls a private handler such as Timer2_Tick, as its timer or control would.</summary>
     Public Sub Raise(ByVal form As Form1, ByVal handler As String)
-        GetType(Form1).GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, {form, EventArgs.Empty})
+        GetType(Form1).GetMethod(handler, Hidden).Invoke(form, {form, EventArgs.Empty})
     End Sub
 End Module
