@@ -23,7 +23,7 @@ Partial Public Class Form1
     ''' In dwFlags, 1 is KEYEVENTF_EXTENDEDKEY and 2 is KEYEVENTF_KEYUP. A key value is passed as
     ''' bVk, so it must fit in a Byte.
     ''' </summary>
-    Private Declare Sub keybd_event Lib "user32" (ByVal bVk As Byte, ByVal bScan As Byte, ByVal dwFlags As Long, ByVal dwExtraInfo As Long)
+    Private Declare Sub keybd_event Lib "user32" (ByVal bVk As Byte, ByVal bScan As Byte, ByVal dwFlags As Integer, ByVal dwExtraInfo As IntPtr)
 
     ''' <summary>
     ''' Runs one limiter check for the car in veh. It taps the key once when newvalue reaches the
@@ -50,7 +50,7 @@ Partial Public Class Form1
                     ' Comparing an Integer with Text converts the text to a number. Empty or
                     ' non-numeric text throws, the Catch below swallows it, and the pass ends with
                     ' no tap.
-                    If newvalue >= uf1h.Text Then
+                    If newvalue >= uf1h.Text And is_bouncing = 0 Then
                         ' Key down, with the extended-key flag set. If the key value does not fit
                         ' in a Byte, the conversion throws before any key is sent.
                         keybd_event(key, 0, 0 + 1, 0)
@@ -59,8 +59,8 @@ Partial Public Class Form1
                         Thread.Sleep(bouncetimer)
                         ' Key up, which completes a single tap of the key.
                         keybd_event(key, 0, 0 + 2, 0)
-                        ' is_bouncing is not checked before this tap, so the tap repeats on every
-                        ' pass while revs stay at or above the high setting.
+                        ' is_bouncing is checked before this tap, so it is sent once while revs stay
+                        ' at or above the high setting, until the low tap.
                         is_bouncing = 1
                     End If
 
@@ -78,7 +78,7 @@ Partial Public Class Form1
             ElseIf veh = "XFG" Then
                 ' Same high and low pattern as UF1, using the XFG boxes.
                 If xfgrev.Checked = True Then
-                    If newvalue >= xfgh.Text Then
+                    If newvalue >= xfgh.Text And is_bouncing = 0 Then
                         keybd_event(key, 0, 0 + 1, 0)
                         Thread.Sleep(bouncetimer)
                         keybd_event(key, 0, 0 + 2, 0)
@@ -95,7 +95,7 @@ Partial Public Class Form1
             ElseIf veh = "XRG" Then
                 ' Same pattern, using the XRG boxes.
                 If xrgrev.Checked = True Then
-                    If newvalue >= xrgh.Text Then
+                    If newvalue >= xrgh.Text And is_bouncing = 0 Then
                         keybd_event(key, 0, 0 + 1, 0)
                         Thread.Sleep(bouncetimer)
                         keybd_event(key, 0, 0 + 2, 0)
@@ -112,7 +112,7 @@ Partial Public Class Form1
             ElseIf veh = "LX4" Then
                 ' Same pattern, using the LX4 boxes.
                 If lx4rev.Checked = True Then
-                    If newvalue >= lx4h.Text Then
+                    If newvalue >= lx4h.Text And is_bouncing = 0 Then
                         keybd_event(key, 0, 0 + 1, 0)
                         Thread.Sleep(bouncetimer)
                         keybd_event(key, 0, 0 + 2, 0)
@@ -129,7 +129,7 @@ Partial Public Class Form1
             ElseIf veh = "LX6" Then
                 ' Same pattern, using the LX6 boxes.
                 If lx6rev.Checked = True Then
-                    If newvalue >= lx6h.Text Then
+                    If newvalue >= lx6h.Text And is_bouncing = 0 Then
                         keybd_event(key, 0, 0 + 1, 0)
                         Thread.Sleep(bouncetimer)
                         keybd_event(key, 0, 0 + 2, 0)
@@ -146,7 +146,7 @@ Partial Public Class Form1
             ElseIf veh = "RB4" Then
                 ' Same pattern, using the RB4 boxes.
                 If rb4rev.Checked = True Then
-                    If newvalue >= rb4h.Text Then
+                    If newvalue >= rb4h.Text And is_bouncing = 0 Then
                         keybd_event(key, 0, 0 + 1, 0)
                         Thread.Sleep(bouncetimer)
                         keybd_event(key, 0, 0 + 2, 0)
@@ -163,7 +163,7 @@ Partial Public Class Form1
             ElseIf veh = "FXO" Then
                 ' Same pattern, using the FXO boxes.
                 If fxorev.Checked = True Then
-                    If newvalue >= fxoh.Text Then
+                    If newvalue >= fxoh.Text And is_bouncing = 0 Then
                         keybd_event(key, 0, 0 + 1, 0)
                         Thread.Sleep(bouncetimer)
                         keybd_event(key, 0, 0 + 2, 0)
@@ -180,7 +180,7 @@ Partial Public Class Form1
             ElseIf veh = "XRT" Then
                 ' Same pattern, using the XRT boxes.
                 If xrtrev.Checked = True Then
-                    If newvalue >= xrth.Text Then
+                    If newvalue >= xrth.Text And is_bouncing = 0 Then
                         keybd_event(key, 0, 0 + 1, 0)
                         Thread.Sleep(bouncetimer)
                         keybd_event(key, 0, 0 + 2, 0)
@@ -197,7 +197,7 @@ Partial Public Class Form1
             ElseIf veh = "RAC" Then
                 ' For RAC, the tick box is recrev, while the text boxes are racl and rach.
                 If recrev.Checked = True Then
-                    If newvalue >= rach.Text Then
+                    If newvalue >= rach.Text And is_bouncing = 0 Then
                         keybd_event(key, 0, 0 + 1, 0)
                         Thread.Sleep(bouncetimer)
                         keybd_event(key, 0, 0 + 2, 0)
@@ -214,7 +214,7 @@ Partial Public Class Form1
             ElseIf veh = "FZ5" Then
                 ' Same pattern, using the FZ5 boxes.
                 If fz5rev.Checked = True Then
-                    If newvalue >= fz5h.Text Then
+                    If newvalue >= fz5h.Text And is_bouncing = 0 Then
                         keybd_event(key, 0, 0 + 1, 0)
                         Thread.Sleep(bouncetimer)
                         keybd_event(key, 0, 0 + 2, 0)
@@ -230,7 +230,7 @@ Partial Public Class Form1
                 End If
             ElseIf veh = "UFR" Then
                 If ufrrev.Checked = True Then
-                    If newvalue >= ufrh.Text Then
+                    If newvalue >= ufrh.Text And is_bouncing = 0 Then
                         keybd_event(key, 0, 0 + 1, 0)
                         Thread.Sleep(bouncetimer)
                         keybd_event(key, 0, 0 + 2, 0)
@@ -247,7 +247,7 @@ Partial Public Class Form1
             ElseIf veh = "XFR" Then
                 ' Same pattern, using the XFR boxes.
                 If xfrrev.Checked = True Then
-                    If newvalue >= xfrh.Text Then
+                    If newvalue >= xfrh.Text And is_bouncing = 0 Then
                         keybd_event(key, 0, 0 + 1, 0)
                         Thread.Sleep(bouncetimer)
                         keybd_event(key, 0, 0 + 2, 0)
@@ -263,7 +263,7 @@ Partial Public Class Form1
                 End If
             ElseIf veh = "FXR" Then
                 If fxrrev.Checked = True Then
-                    If newvalue >= fxrh.Text Then
+                    If newvalue >= fxrh.Text And is_bouncing = 0 Then
                         keybd_event(key, 0, 0 + 1, 0)
                         Thread.Sleep(bouncetimer)
                         keybd_event(key, 0, 0 + 2, 0)
@@ -280,7 +280,7 @@ Partial Public Class Form1
             ElseIf veh = "XRR" Then
                 ' Same pattern, using the XRR boxes.
                 If xrrrev.Checked = True Then
-                    If newvalue >= xrrh.Text Then
+                    If newvalue >= xrrh.Text And is_bouncing = 0 Then
                         keybd_event(key, 0, 0 + 1, 0)
                         Thread.Sleep(bouncetimer)
                         keybd_event(key, 0, 0 + 2, 0)
@@ -297,7 +297,7 @@ Partial Public Class Form1
             ElseIf veh = "FZR" Then
                 ' Same pattern, using the FZR boxes.
                 If fzrrev.Checked = True Then
-                    If newvalue >= fzrh.Text Then
+                    If newvalue >= fzrh.Text And is_bouncing = 0 Then
                         keybd_event(key, 0, 0 + 1, 0)
                         Thread.Sleep(bouncetimer)
                         keybd_event(key, 0, 0 + 2, 0)
@@ -314,7 +314,7 @@ Partial Public Class Form1
             ElseIf veh = "MRT" Then
                 ' Same pattern, using the MRT boxes.
                 If mrtrev.Checked = True Then
-                    If newvalue >= mrth.Text Then
+                    If newvalue >= mrth.Text And is_bouncing = 0 Then
                         keybd_event(key, 0, 0 + 1, 0)
                         Thread.Sleep(bouncetimer)
                         keybd_event(key, 0, 0 + 2, 0)
@@ -331,7 +331,7 @@ Partial Public Class Form1
             ElseIf veh = "FBM" Then
                 ' Same pattern, using the FBM boxes.
                 If fbmrev.Checked = True Then
-                    If newvalue >= fbmh.Text Then
+                    If newvalue >= fbmh.Text And is_bouncing = 0 Then
                         keybd_event(key, 0, 0 + 1, 0)
                         Thread.Sleep(bouncetimer)
                         keybd_event(key, 0, 0 + 2, 0)
@@ -348,7 +348,7 @@ Partial Public Class Form1
             ElseIf veh = "FOX" Then
                 ' Same pattern, using the FOX boxes.
                 If foxrev.Checked = True Then ' FOX
-                    If newvalue >= foxh.Text Then
+                    If newvalue >= foxh.Text And is_bouncing = 0 Then
                         keybd_event(key, 0, 0 + 1, 0)
                         Thread.Sleep(bouncetimer)
                         keybd_event(key, 0, 0 + 2, 0)
@@ -365,7 +365,7 @@ Partial Public Class Form1
             ElseIf veh = "FO8" Then
                 ' Same pattern, using the FO8 boxes.
                 If fo8rev.Checked = True Then ' FO8
-                    If newvalue >= fo8h.Text Then
+                    If newvalue >= fo8h.Text And is_bouncing = 0 Then
                         keybd_event(key, 0, 0 + 1, 0)
                         Thread.Sleep(bouncetimer)
                         keybd_event(key, 0, 0 + 2, 0)

@@ -104,7 +104,7 @@ static void mark_hook_thread(void)
     }
 }
 
-void keybd_event(uint8_t bVk, uint8_t bScan, int64_t dwFlags, int64_t dwExtraInfo)
+void keybd_event(uint8_t bVk, uint8_t bScan, uint32_t dwFlags, uintptr_t dwExtraInfo)
 {
     int up = (dwFlags & KEYEVENTF_KEYUP) != 0;
     printf("keybd_event %d %s\n", bVk, up ? "up" : "down");
@@ -162,12 +162,12 @@ void *GetModuleHandleA(const char *lpModuleName)
 }
 
 /* This desktop has no window of the class searched for. */
-int64_t FindWindowExA(int64_t hWndParent, int64_t hWndChildAfter, const char *lpszClass, const char *lpszWindow)
+intptr_t FindWindowExA(intptr_t hWndParent, intptr_t hWndChildAfter, const char *lpszClass, const char *lpszWindow)
 {
     return 0;
 }
 
-int ShowWindow(int64_t hWnd, int nCmdShow)
+int ShowWindow(intptr_t hWnd, int nCmdShow)
 {
     return 0;
 }

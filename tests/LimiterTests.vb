@@ -22,13 +22,14 @@ Public Class LimiterTests
     End Function
 
     <Fact>
-    Public Sub RevLimiterTapsAtTheHighBoxThenOnceAtTheLowBox()
+    Public Sub RevLimiterTapsOnceAtTheHighBoxThenOnceAtTheLowBox()
         WithLimiterOn(
             Sub(form)
                 Assert.Equal("", Tick(form, "Timer2_Tick", "XRT", 7300))
                 Dim clock = Stopwatch.StartNew()
                 Assert.Equal(Tap, Tick(form, "Timer2_Tick", "XRT", 7500))
                 Assert.InRange(clock.ElapsedMilliseconds, 170 \ 4, 1000)
+                Assert.Equal("", Tick(form, "Timer2_Tick", "XRT", 7600))
                 Assert.Equal("", Tick(form, "Timer2_Tick", "XRT", 7300))
                 Assert.Equal(Tap, Tick(form, "Timer2_Tick", "XRT", 7100))
                 Assert.Equal("", Tick(form, "Timer2_Tick", "XRT", 7000))
