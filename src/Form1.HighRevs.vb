@@ -391,7 +391,7 @@ Partial Public Class Form1
     ''' Each call runs one limiter pass. A pass that taps the key holds this tick for at least
     ''' bouncetimer per tap, and twice that if both taps fire.
     ''' </summary>
-    Private Sub Timer2_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer5.Tick
+    Private Sub Timer5_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer5.Tick
 
          update_high_revs()
 

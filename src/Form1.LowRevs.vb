@@ -389,7 +389,7 @@ Partial Public Class Form1
     ''' Each tick re-checks the current car and revs. Revs that stay inside the band therefore cause
     ''' the full sequence to be sent again on every tick.
     ''' </summary>
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer4.Tick
+    Private Sub Timer4_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer4.Tick
 
         update_low_revs()
 

@@ -153,7 +153,7 @@ Module Harness
         GetType(Form1).GetField(name, Hidden).SetValue(form, value)
     End Sub
 
-    ''' <summary>Calls a private handler such as Timer2_Tick, as its timer or control would.</summary>
+    ''' <summary>Calls a private handler such as Timer5_Tick, as its timer or control would.</summary>
     Public Sub Raise(ByVal form As Form1, ByVal handler As String)
         GetType(Form1).GetMethod(handler, Hidden).Invoke(form, {form, EventArgs.Empty})
     End Sub

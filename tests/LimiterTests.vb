@@ -25,16 +25,16 @@ Public Class LimiterTests
     Public Sub RevLimiterTapsOnceAtTheHighBoxThenOnceAtTheLowBox()
         WithLimiterOn(
             Sub(form)
-                Assert.Equal("", Tick(form, "Timer2_Tick", "XRT", 7300))
+                Assert.Equal("", Tick(form, "Timer5_Tick", "XRT", 7300))
                 Dim clock = Stopwatch.StartNew()
-                Assert.Equal(Tap, Tick(form, "Timer2_Tick", "XRT", 7500))
+                Assert.Equal(Tap, Tick(form, "Timer5_Tick", "XRT", 7500))
                 Assert.InRange(clock.ElapsedMilliseconds, 170 \ 4, 1000)
-                Assert.Equal("", Tick(form, "Timer2_Tick", "XRT", 7600))
-                Assert.Equal("", Tick(form, "Timer2_Tick", "XRT", 7300))
-                Assert.Equal(Tap, Tick(form, "Timer2_Tick", "XRT", 7100))
-                Assert.Equal("", Tick(form, "Timer2_Tick", "XRT", 7000))
-                Assert.Equal("", Tick(form, "Timer2_Tick", "UF1", 9000))
-                Assert.Equal("", Tick(form, "Timer2_Tick", "XXX", 9000))
+                Assert.Equal("", Tick(form, "Timer5_Tick", "XRT", 7600))
+                Assert.Equal("", Tick(form, "Timer5_Tick", "XRT", 7300))
+                Assert.Equal(Tap, Tick(form, "Timer5_Tick", "XRT", 7100))
+                Assert.Equal("", Tick(form, "Timer5_Tick", "XRT", 7000))
+                Assert.Equal("", Tick(form, "Timer5_Tick", "UF1", 9000))
+                Assert.Equal("", Tick(form, "Timer5_Tick", "XXX", 9000))
             End Sub, "XRT=0,1,7100,7500")
     End Sub
 
@@ -43,8 +43,8 @@ Public Class LimiterTests
         WithLimiterOn(
             Sub(form)
                 For Each car In {"RAC", "UFR", "FXR"}
-                    Assert.Equal(Tap, Tick(form, "Timer2_Tick", car, 7500))
-                    Assert.Equal(Tap, Tick(form, "Timer2_Tick", car, 7100))
+                    Assert.Equal(Tap, Tick(form, "Timer5_Tick", car, 7500))
+                    Assert.Equal(Tap, Tick(form, "Timer5_Tick", car, 7100))
                 Next
             End Sub, "RAC=0,1,7100,7500", "UFR=0,1,7100,7500", "FXR=0,1,7100,7500")
     End Sub
@@ -54,12 +54,12 @@ Public Class LimiterTests
         Dim twice = String.Concat(Enumerable.Repeat(Tap & "keybd_event 8 down" & vbLf & "keybd_event 8 up" & vbLf, 2))
         WithLimiterOn(
             Sub(form)
-                Assert.Equal(twice, Tick(form, "Timer1_Tick", "XRT", 900))
-                Assert.Equal("", Tick(form, "Timer1_Tick", "XRT", 980))
-                Assert.Equal("", Tick(form, "Timer1_Tick", "XRT", 850))
-                Assert.Equal(twice, Tick(form, "Timer1_Tick", "UFR", 1300))
-                Assert.Equal("", Tick(form, "Timer1_Tick", "UFR", 900))
-                Assert.Equal("", Tick(form, "Timer1_Tick", "UF1", 900))
+                Assert.Equal(twice, Tick(form, "Timer4_Tick", "XRT", 900))
+                Assert.Equal("", Tick(form, "Timer4_Tick", "XRT", 980))
+                Assert.Equal("", Tick(form, "Timer4_Tick", "XRT", 850))
+                Assert.Equal(twice, Tick(form, "Timer4_Tick", "UFR", 1300))
+                Assert.Equal("", Tick(form, "Timer4_Tick", "UFR", 900))
+                Assert.Equal("", Tick(form, "Timer4_Tick", "UF1", 900))
             End Sub, "XRT=1,0,7100,7500", "UFR=1,0,7100,7500")
     End Sub
 
@@ -67,7 +67,7 @@ Public Class LimiterTests
     Public Sub TheKeySavedForComboBox2IsTheOneSent()
         WithLimiterOn(
             Sub(form)
-                Assert.Equal("keybd_event 90 down" & vbLf & "keybd_event 90 up" & vbLf, Tick(form, "Timer2_Tick", "XRT", 7600))
+                Assert.Equal("keybd_event 90 down" & vbLf & "keybd_event 90 up" & vbLf, Tick(form, "Timer5_Tick", "XRT", 7600))
             End Sub, "XRT=0,1,7100,7500", "Last=170,3,25,PORT,3")
     End Sub
 End Class
