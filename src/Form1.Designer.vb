@@ -73,7 +73,7 @@ Partial Class Form1
         Me.xrth = New System.Windows.Forms.TextBox
         Me.GroupBox5 = New System.Windows.Forms.GroupBox
         Me.raceng = New System.Windows.Forms.CheckBox
-        Me.recrev = New System.Windows.Forms.CheckBox
+        Me.racrev = New System.Windows.Forms.CheckBox
         Me.racl = New System.Windows.Forms.TextBox
         Me.rach = New System.Windows.Forms.TextBox
         Me.GroupBox4 = New System.Windows.Forms.GroupBox
@@ -586,7 +586,7 @@ Partial Class Form1
         '
         Me.GroupBox5.Controls.Add(Me.rach)
         Me.GroupBox5.Controls.Add(Me.racl)
-        Me.GroupBox5.Controls.Add(Me.recrev)
+        Me.GroupBox5.Controls.Add(Me.racrev)
         Me.GroupBox5.Controls.Add(Me.raceng)
         Me.GroupBox5.Location = New System.Drawing.Point(426, 156)
         Me.GroupBox5.Name = "GroupBox5"
@@ -605,15 +605,15 @@ Partial Class Form1
         Me.raceng.Text = "Engine"
         Me.raceng.UseVisualStyleBackColor = True
         '
-        'recrev
+        'racrev
         '
-        Me.recrev.AutoSize = True
-        Me.recrev.Location = New System.Drawing.Point(8, 46)
-        Me.recrev.Name = "recrev"
-        Me.recrev.Size = New System.Drawing.Size(79, 17)
-        Me.recrev.TabIndex = 46
-        Me.recrev.Text = "Rev Limiter"
-        Me.recrev.UseVisualStyleBackColor = True
+        Me.racrev.AutoSize = True
+        Me.racrev.Location = New System.Drawing.Point(8, 46)
+        Me.racrev.Name = "racrev"
+        Me.racrev.Size = New System.Drawing.Size(79, 17)
+        Me.racrev.TabIndex = 46
+        Me.racrev.Text = "Rev Limiter"
+        Me.racrev.UseVisualStyleBackColor = True
         '
         'racl
         '
@@ -1351,7 +1351,7 @@ Partial Class Form1
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
     Friend WithEvents raceng As System.Windows.Forms.CheckBox
-    Friend WithEvents recrev As System.Windows.Forms.CheckBox
+    Friend WithEvents racrev As System.Windows.Forms.CheckBox
     Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
     Friend WithEvents fxoeng As System.Windows.Forms.CheckBox
     Friend WithEvents fxorev As System.Windows.Forms.CheckBox

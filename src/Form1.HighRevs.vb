@@ -195,8 +195,8 @@ Partial Public Class Form1
                     End If
                 End If
             ElseIf veh = "RAC" Then
-                ' For RAC, the tick box is recrev, while the text boxes are racl and rach.
-                If recrev.Checked = True Then
+                ' Same pattern, using the RAC boxes.
+                If racrev.Checked = True Then
                     If newvalue >= rach.Text And is_bouncing = 0 Then
                         keybd_event(key, 0, 0 + 1, 0)
                         Thread.Sleep(bouncetimer)

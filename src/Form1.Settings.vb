@@ -114,7 +114,7 @@ Partial Public Class Form1
         charSeparators8(0) = ","
         raceng3 = raceng2.Split(charSeparators8)
         raceng.CheckState = raceng3(0)
-        recrev.CheckState = raceng3(1)
+        racrev.CheckState = raceng3(1)
         racl.Text = raceng3(2)
         rach.Text = raceng3(3)
 
@@ -449,7 +449,7 @@ Partial Public Class Form1
             .WriteLine(rb4eng.CheckState & "," & rb4rev.CheckState & "," & rb4l.Text & "," & rb4h.Text)
             .WriteLine(fxoeng.CheckState & "," & fxorev.CheckState & "," & fxol.Text & "," & fxoh.Text)
             .WriteLine(xrteng.CheckState & "," & xrtrev.CheckState & "," & xrtl.Text & "," & xrth.Text)
-            .WriteLine(raceng.CheckState & "," & recrev.CheckState & "," & racl.Text & "," & rach.Text)
+            .WriteLine(raceng.CheckState & "," & racrev.CheckState & "," & racl.Text & "," & rach.Text)
             .WriteLine(fz5eng.CheckState & "," & fz5rev.CheckState & "," & fz5l.Text & "," & fz5h.Text)
             .WriteLine(ufreng.CheckState & "," & ufrrev.CheckState & "," & ufrl.Text & "," & ufrh.Text)
             .WriteLine(xfreng.CheckState & "," & xfrrev.CheckState & "," & xfrl.Text & "," & xfrh.Text)

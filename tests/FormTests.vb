@@ -30,7 +30,7 @@ Public Class FormTests
                     Dim name = Cars(i).ToLower()
                     Dim box = Function(suffix As String) form.Controls.Find(suffix, True).Single()
                     Assert.Equal(i Mod 2 = 1, CType(box(name & "eng"), CheckBox).Checked)
-                    Assert.Equal(i Mod 2 = 0, CType(box(If(name = "rac", "recrev", name & "rev")), CheckBox).Checked)
+                    Assert.Equal(i Mod 2 = 0, CType(box(name & "rev"), CheckBox).Checked)
                     Assert.Equal({(6000 + i).ToString(), (8000 + i).ToString()}, {box(name & "l").Text, box(name & "h").Text})
                 Next
                 Assert.Equal({"250 Milliseconds", "Z", port.ToString(), "End"}, {form.Label9.Text, form.ComboBox2.Text, form.TextBox1.Text, form.ComboBox3.Text})
