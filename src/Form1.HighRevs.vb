@@ -53,12 +53,12 @@ Partial Public Class Form1
                     If newvalue >= uf1h.Text And is_bouncing = 0 Then
                         ' Key down, with the extended-key flag set. If the key value does not fit
                         ' in a Byte, the conversion throws before any key is sent.
-                        keybd_event(key, 0, 0 + 1, 0)
+                        keybd_event(key, 0, 1, 0)
                         ' Sleep blocks the calling thread. When this runs from a Forms timer tick,
                         ' the form stops responding for the whole hold.
                         Thread.Sleep(bouncetimer)
                         ' Key up, which completes a single tap of the key.
-                        keybd_event(key, 0, 0 + 2, 0)
+                        keybd_event(key, 0, 2, 0)
                         ' is_bouncing is checked before this tap, so it is sent once while revs stay
                         ' at or above the high setting, until the low tap.
                         is_bouncing = 1
@@ -69,9 +69,9 @@ Partial Public Class Form1
                     ' with high 7000, low 7500 and revs 7200, two taps are sent and is_bouncing
                     ' ends at 0.
                     If newvalue <= uf1l.Text And is_bouncing = 1 Then
-                        keybd_event(key, 0, 0 + 1, 0)
+                        keybd_event(key, 0, 1, 0)
                         Thread.Sleep(bouncetimer)
-                        keybd_event(key, 0, 0 + 2, 0)
+                        keybd_event(key, 0, 2, 0)
                         is_bouncing = 0
                     End If
                 End If
@@ -79,16 +79,16 @@ Partial Public Class Form1
                 ' Same high and low pattern as UF1, using the XFG boxes.
                 If xfgrev.Checked = True Then
                     If newvalue >= xfgh.Text And is_bouncing = 0 Then
-                        keybd_event(key, 0, 0 + 1, 0)
+                        keybd_event(key, 0, 1, 0)
                         Thread.Sleep(bouncetimer)
-                        keybd_event(key, 0, 0 + 2, 0)
+                        keybd_event(key, 0, 2, 0)
                         is_bouncing = 1
                     End If
 
                     If newvalue <= xfgl.Text And is_bouncing = 1 Then
-                        keybd_event(key, 0, 0 + 1, 0)
+                        keybd_event(key, 0, 1, 0)
                         Thread.Sleep(bouncetimer)
-                        keybd_event(key, 0, 0 + 2, 0)
+                        keybd_event(key, 0, 2, 0)
                         is_bouncing = 0
                     End If
                 End If
@@ -96,16 +96,16 @@ Partial Public Class Form1
                 ' Same pattern, using the XRG boxes.
                 If xrgrev.Checked = True Then
                     If newvalue >= xrgh.Text And is_bouncing = 0 Then
-                        keybd_event(key, 0, 0 + 1, 0)
+                        keybd_event(key, 0, 1, 0)
                         Thread.Sleep(bouncetimer)
-                        keybd_event(key, 0, 0 + 2, 0)
+                        keybd_event(key, 0, 2, 0)
                         is_bouncing = 1
                     End If
 
                     If newvalue <= xrgl.Text And is_bouncing = 1 Then
-                        keybd_event(key, 0, 0 + 1, 0)
+                        keybd_event(key, 0, 1, 0)
                         Thread.Sleep(bouncetimer)
-                        keybd_event(key, 0, 0 + 2, 0)
+                        keybd_event(key, 0, 2, 0)
                         is_bouncing = 0
                     End If
                 End If
@@ -113,16 +113,16 @@ Partial Public Class Form1
                 ' Same pattern, using the LX4 boxes.
                 If lx4rev.Checked = True Then
                     If newvalue >= lx4h.Text And is_bouncing = 0 Then
-                        keybd_event(key, 0, 0 + 1, 0)
+                        keybd_event(key, 0, 1, 0)
                         Thread.Sleep(bouncetimer)
-                        keybd_event(key, 0, 0 + 2, 0)
+                        keybd_event(key, 0, 2, 0)
                         is_bouncing = 1
                     End If
 
                     If newvalue <= lx4l.Text And is_bouncing = 1 Then
-                        keybd_event(key, 0, 0 + 1, 0)
+                        keybd_event(key, 0, 1, 0)
                         Thread.Sleep(bouncetimer)
-                        keybd_event(key, 0, 0 + 2, 0)
+                        keybd_event(key, 0, 2, 0)
                         is_bouncing = 0
                     End If
                 End If
@@ -130,16 +130,16 @@ Partial Public Class Form1
                 ' Same pattern, using the LX6 boxes.
                 If lx6rev.Checked = True Then
                     If newvalue >= lx6h.Text And is_bouncing = 0 Then
-                        keybd_event(key, 0, 0 + 1, 0)
+                        keybd_event(key, 0, 1, 0)
                         Thread.Sleep(bouncetimer)
-                        keybd_event(key, 0, 0 + 2, 0)
+                        keybd_event(key, 0, 2, 0)
                         is_bouncing = 1
                     End If
 
                     If newvalue <= lx6l.Text And is_bouncing = 1 Then
-                        keybd_event(key, 0, 0 + 1, 0)
+                        keybd_event(key, 0, 1, 0)
                         Thread.Sleep(bouncetimer)
-                        keybd_event(key, 0, 0 + 2, 0)
+                        keybd_event(key, 0, 2, 0)
                         is_bouncing = 0
                     End If
                 End If
@@ -147,16 +147,16 @@ Partial Public Class Form1
                 ' Same pattern, using the RB4 boxes.
                 If rb4rev.Checked = True Then
                     If newvalue >= rb4h.Text And is_bouncing = 0 Then
-                        keybd_event(key, 0, 0 + 1, 0)
+                        keybd_event(key, 0, 1, 0)
                         Thread.Sleep(bouncetimer)
-                        keybd_event(key, 0, 0 + 2, 0)
+                        keybd_event(key, 0, 2, 0)
                         is_bouncing = 1
                     End If
 
                     If newvalue <= rb4l.Text And is_bouncing = 1 Then
-                        keybd_event(key, 0, 0 + 1, 0)
+                        keybd_event(key, 0, 1, 0)
                         Thread.Sleep(bouncetimer)
-                        keybd_event(key, 0, 0 + 2, 0)
+                        keybd_event(key, 0, 2, 0)
                         is_bouncing = 0
                     End If
                 End If
@@ -164,16 +164,16 @@ Partial Public Class Form1
                 ' Same pattern, using the FXO boxes.
                 If fxorev.Checked = True Then
                     If newvalue >= fxoh.Text And is_bouncing = 0 Then
-                        keybd_event(key, 0, 0 + 1, 0)
+                        keybd_event(key, 0, 1, 0)
                         Thread.Sleep(bouncetimer)
-                        keybd_event(key, 0, 0 + 2, 0)
+                        keybd_event(key, 0, 2, 0)
                         is_bouncing = 1
                     End If
 
                     If newvalue <= fxol.Text And is_bouncing = 1 Then
-                        keybd_event(key, 0, 0 + 1, 0)
+                        keybd_event(key, 0, 1, 0)
                         Thread.Sleep(bouncetimer)
-                        keybd_event(key, 0, 0 + 2, 0)
+                        keybd_event(key, 0, 2, 0)
                         is_bouncing = 0
                     End If
                 End If
@@ -181,16 +181,16 @@ Partial Public Class Form1
                 ' Same pattern, using the XRT boxes.
                 If xrtrev.Checked = True Then
                     If newvalue >= xrth.Text And is_bouncing = 0 Then
-                        keybd_event(key, 0, 0 + 1, 0)
+                        keybd_event(key, 0, 1, 0)
                         Thread.Sleep(bouncetimer)
-                        keybd_event(key, 0, 0 + 2, 0)
+                        keybd_event(key, 0, 2, 0)
                         is_bouncing = 1
                     End If
 
                     If newvalue <= xrtl.Text And is_bouncing = 1 Then
-                        keybd_event(key, 0, 0 + 1, 0)
+                        keybd_event(key, 0, 1, 0)
                         Thread.Sleep(bouncetimer)
-                        keybd_event(key, 0, 0 + 2, 0)
+                        keybd_event(key, 0, 2, 0)
                         is_bouncing = 0
                     End If
                 End If
@@ -198,16 +198,16 @@ Partial Public Class Form1
                 ' Same pattern, using the RAC boxes.
                 If racrev.Checked = True Then
                     If newvalue >= rach.Text And is_bouncing = 0 Then
-                        keybd_event(key, 0, 0 + 1, 0)
+                        keybd_event(key, 0, 1, 0)
                         Thread.Sleep(bouncetimer)
-                        keybd_event(key, 0, 0 + 2, 0)
+                        keybd_event(key, 0, 2, 0)
                         is_bouncing = 1
                     End If
 
                     If newvalue <= racl.Text And is_bouncing = 1 Then
-                        keybd_event(key, 0, 0 + 1, 0)
+                        keybd_event(key, 0, 1, 0)
                         Thread.Sleep(bouncetimer)
-                        keybd_event(key, 0, 0 + 2, 0)
+                        keybd_event(key, 0, 2, 0)
                         is_bouncing = 0
                     End If
                 End If
@@ -215,32 +215,32 @@ Partial Public Class Form1
                 ' Same pattern, using the FZ5 boxes.
                 If fz5rev.Checked = True Then
                     If newvalue >= fz5h.Text And is_bouncing = 0 Then
-                        keybd_event(key, 0, 0 + 1, 0)
+                        keybd_event(key, 0, 1, 0)
                         Thread.Sleep(bouncetimer)
-                        keybd_event(key, 0, 0 + 2, 0)
+                        keybd_event(key, 0, 2, 0)
                         is_bouncing = 1
                     End If
 
                     If newvalue <= fz5l.Text And is_bouncing = 1 Then
-                        keybd_event(key, 0, 0 + 1, 0)
+                        keybd_event(key, 0, 1, 0)
                         Thread.Sleep(bouncetimer)
-                        keybd_event(key, 0, 0 + 2, 0)
+                        keybd_event(key, 0, 2, 0)
                         is_bouncing = 0
                     End If
                 End If
             ElseIf veh = "UFR" Then
                 If ufrrev.Checked = True Then
                     If newvalue >= ufrh.Text And is_bouncing = 0 Then
-                        keybd_event(key, 0, 0 + 1, 0)
+                        keybd_event(key, 0, 1, 0)
                         Thread.Sleep(bouncetimer)
-                        keybd_event(key, 0, 0 + 2, 0)
+                        keybd_event(key, 0, 2, 0)
                         is_bouncing = 1
                     End If
 
                     If newvalue <= ufrl.Text And is_bouncing = 1 Then
-                        keybd_event(key, 0, 0 + 1, 0)
+                        keybd_event(key, 0, 1, 0)
                         Thread.Sleep(bouncetimer)
-                        keybd_event(key, 0, 0 + 2, 0)
+                        keybd_event(key, 0, 2, 0)
                         is_bouncing = 0
                     End If
                 End If
@@ -248,32 +248,32 @@ Partial Public Class Form1
                 ' Same pattern, using the XFR boxes.
                 If xfrrev.Checked = True Then
                     If newvalue >= xfrh.Text And is_bouncing = 0 Then
-                        keybd_event(key, 0, 0 + 1, 0)
+                        keybd_event(key, 0, 1, 0)
                         Thread.Sleep(bouncetimer)
-                        keybd_event(key, 0, 0 + 2, 0)
+                        keybd_event(key, 0, 2, 0)
                         is_bouncing = 1
                     End If
 
                     If newvalue <= xfrl.Text And is_bouncing = 1 Then
-                        keybd_event(key, 0, 0 + 1, 0)
+                        keybd_event(key, 0, 1, 0)
                         Thread.Sleep(bouncetimer)
-                        keybd_event(key, 0, 0 + 2, 0)
+                        keybd_event(key, 0, 2, 0)
                         is_bouncing = 0
                     End If
                 End If
             ElseIf veh = "FXR" Then
                 If fxrrev.Checked = True Then
                     If newvalue >= fxrh.Text And is_bouncing = 0 Then
-                        keybd_event(key, 0, 0 + 1, 0)
+                        keybd_event(key, 0, 1, 0)
                         Thread.Sleep(bouncetimer)
-                        keybd_event(key, 0, 0 + 2, 0)
+                        keybd_event(key, 0, 2, 0)
                         is_bouncing = 1
                     End If
 
                     If newvalue <= fxrl.Text And is_bouncing = 1 Then
-                        keybd_event(key, 0, 0 + 1, 0)
+                        keybd_event(key, 0, 1, 0)
                         Thread.Sleep(bouncetimer)
-                        keybd_event(key, 0, 0 + 2, 0)
+                        keybd_event(key, 0, 2, 0)
                         is_bouncing = 0
                     End If
                 End If
@@ -281,16 +281,16 @@ Partial Public Class Form1
                 ' Same pattern, using the XRR boxes.
                 If xrrrev.Checked = True Then
                     If newvalue >= xrrh.Text And is_bouncing = 0 Then
-                        keybd_event(key, 0, 0 + 1, 0)
+                        keybd_event(key, 0, 1, 0)
                         Thread.Sleep(bouncetimer)
-                        keybd_event(key, 0, 0 + 2, 0)
+                        keybd_event(key, 0, 2, 0)
                         is_bouncing = 1
                     End If
 
                     If newvalue <= xrrl.Text And is_bouncing = 1 Then
-                        keybd_event(key, 0, 0 + 1, 0)
+                        keybd_event(key, 0, 1, 0)
                         Thread.Sleep(bouncetimer)
-                        keybd_event(key, 0, 0 + 2, 0)
+                        keybd_event(key, 0, 2, 0)
                         is_bouncing = 0
                     End If
                 End If
@@ -298,16 +298,16 @@ Partial Public Class Form1
                 ' Same pattern, using the FZR boxes.
                 If fzrrev.Checked = True Then
                     If newvalue >= fzrh.Text And is_bouncing = 0 Then
-                        keybd_event(key, 0, 0 + 1, 0)
+                        keybd_event(key, 0, 1, 0)
                         Thread.Sleep(bouncetimer)
-                        keybd_event(key, 0, 0 + 2, 0)
+                        keybd_event(key, 0, 2, 0)
                         is_bouncing = 1
                     End If
 
                     If newvalue <= fzrl.Text And is_bouncing = 1 Then
-                        keybd_event(key, 0, 0 + 1, 0)
+                        keybd_event(key, 0, 1, 0)
                         Thread.Sleep(bouncetimer)
-                        keybd_event(key, 0, 0 + 2, 0)
+                        keybd_event(key, 0, 2, 0)
                         is_bouncing = 0
                     End If
                 End If
@@ -315,16 +315,16 @@ Partial Public Class Form1
                 ' Same pattern, using the MRT boxes.
                 If mrtrev.Checked = True Then
                     If newvalue >= mrth.Text And is_bouncing = 0 Then
-                        keybd_event(key, 0, 0 + 1, 0)
+                        keybd_event(key, 0, 1, 0)
                         Thread.Sleep(bouncetimer)
-                        keybd_event(key, 0, 0 + 2, 0)
+                        keybd_event(key, 0, 2, 0)
                         is_bouncing = 1
                     End If
 
                     If newvalue <= mrtl.Text And is_bouncing = 1 Then
-                        keybd_event(key, 0, 0 + 1, 0)
+                        keybd_event(key, 0, 1, 0)
                         Thread.Sleep(bouncetimer)
-                        keybd_event(key, 0, 0 + 2, 0)
+                        keybd_event(key, 0, 2, 0)
                         is_bouncing = 0
                     End If
                 End If
@@ -332,16 +332,16 @@ Partial Public Class Form1
                 ' Same pattern, using the FBM boxes.
                 If fbmrev.Checked = True Then
                     If newvalue >= fbmh.Text And is_bouncing = 0 Then
-                        keybd_event(key, 0, 0 + 1, 0)
+                        keybd_event(key, 0, 1, 0)
                         Thread.Sleep(bouncetimer)
-                        keybd_event(key, 0, 0 + 2, 0)
+                        keybd_event(key, 0, 2, 0)
                         is_bouncing = 1
                     End If
 
                     If newvalue <= fbml.Text And is_bouncing = 1 Then
-                        keybd_event(key, 0, 0 + 1, 0)
+                        keybd_event(key, 0, 1, 0)
                         Thread.Sleep(bouncetimer)
-                        keybd_event(key, 0, 0 + 2, 0)
+                        keybd_event(key, 0, 2, 0)
                         is_bouncing = 0
                     End If
                 End If
@@ -349,16 +349,16 @@ Partial Public Class Form1
                 ' Same pattern, using the FOX boxes.
                 If foxrev.Checked = True Then ' FOX
                     If newvalue >= foxh.Text And is_bouncing = 0 Then
-                        keybd_event(key, 0, 0 + 1, 0)
+                        keybd_event(key, 0, 1, 0)
                         Thread.Sleep(bouncetimer)
-                        keybd_event(key, 0, 0 + 2, 0)
+                        keybd_event(key, 0, 2, 0)
                         is_bouncing = 1
                     End If
 
                     If newvalue <= foxl.Text And is_bouncing = 1 Then
-                        keybd_event(key, 0, 0 + 1, 0)
+                        keybd_event(key, 0, 1, 0)
                         Thread.Sleep(bouncetimer)
-                        keybd_event(key, 0, 0 + 2, 0)
+                        keybd_event(key, 0, 2, 0)
                         is_bouncing = 0
                     End If
                 End If
@@ -366,16 +366,16 @@ Partial Public Class Form1
                 ' Same pattern, using the FO8 boxes.
                 If fo8rev.Checked = True Then ' FO8
                     If newvalue >= fo8h.Text And is_bouncing = 0 Then
-                        keybd_event(key, 0, 0 + 1, 0)
+                        keybd_event(key, 0, 1, 0)
                         Thread.Sleep(bouncetimer)
-                        keybd_event(key, 0, 0 + 2, 0)
+                        keybd_event(key, 0, 2, 0)
                         is_bouncing = 1
                     End If
 
                     If newvalue <= fo8l.Text And is_bouncing = 1 Then
-                        keybd_event(key, 0, 0 + 1, 0)
+                        keybd_event(key, 0, 1, 0)
                         Thread.Sleep(bouncetimer)
-                        keybd_event(key, 0, 0 + 2, 0)
+                        keybd_event(key, 0, 2, 0)
                         is_bouncing = 0
                     End If
                 End If
