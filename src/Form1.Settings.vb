@@ -6,7 +6,7 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
 #Region "Settings"
-    Public Function GetFileContents(ByVal FullPath As [String]) As String
+    Public Function GetFileContents(ByVal FullPath As String) As String
 
         Dim strContents As String
         Dim objReader As StreamReader
@@ -434,7 +434,6 @@ Partial Public Class Form1
     ''' overwrites the file. Failures throw rather than return False.
     ''' </summary>
     Public Function SaveTextToFile(ByVal FullPath As String) As Boolean
-        Dim bolResponse As Boolean = False
         Dim objWriter As New System.IO.StreamWriter(FullPath)
         With objWriter
             ' Concatenating CheckState writes its number (0 unchecked, 1 checked, 2
@@ -467,8 +466,7 @@ Partial Public Class Form1
             .Close()
         End With
         ' Reached only after Close has flushed all 20 lines.
-        bolResponse = True
-        Return bolResponse
+        Return True
     End Function
 #End Region
     ''' <summary>
